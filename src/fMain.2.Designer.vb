@@ -1,0 +1,66 @@
+Partial Class fMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents box1 As System.Windows.Forms.GroupBox
+    Friend WithEvents nMinSNRDVBS2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nMinSNRDVBS As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cIniFormat As System.Windows.Forms.ComboBox
+    Friend WithEvents btnExplore As System.Windows.Forms.Button
+    Friend WithEvents cDevices As System.Windows.Forms.ComboBox
+    Friend WithEvents txtTPDir As System.Windows.Forms.TextBox
+    Friend WithEvents btnStart As System.Windows.Forms.Button
+    Friend WithEvents box2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents cSatList As System.Windows.Forms.ComboBox
+    Friend WithEvents box6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents nFecStop As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nFecStart As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents cPol As System.Windows.Forms.ComboBox
+    Friend WithEvents lstScanProf As System.Windows.Forms.ListView
+    Friend WithEvents columnFreq As System.Windows.Forms.ColumnHeader
+    Friend WithEvents columnStep As System.Windows.Forms.ColumnHeader
+    Friend WithEvents columnSR As System.Windows.Forms.ColumnHeader
+    Friend WithEvents columnPol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents nSteps As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents nSRStop As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nSRStart As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents btnDeleteScanProf As System.Windows.Forms.Button
+    Friend WithEvents btnAddScanProf As System.Windows.Forms.Button
+    Friend WithEvents cGlobalProfiles As System.Windows.Forms.ComboBox
+    Friend WithEvents btnSaveProf As System.Windows.Forms.Button
+    Friend WithEvents btnRemoveProf As System.Windows.Forms.Button
+    Friend WithEvents work_blscan As System.ComponentModel.BackgroundWorker
+    Friend WithEvents sStatus As System.Windows.Forms.StatusStrip
+    Friend WithEvents lblstatus_1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblstatus_2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutEBSToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents tConfig As System.Windows.Forms.TabPage
+    Friend WithEvents tScan As System.Windows.Forms.TabPage
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents txtSatName As System.Windows.Forms.TextBox
+    Friend WithEvents txtSatPos As System.Windows.Forms.TextBox
+    Friend WithEvents tpFolder As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents cInfoFormat As System.Windows.Forms.ComboBox
+
+End Class
