@@ -92,9 +92,10 @@ Partial Public Class fMain
     ''' </summary>
     Dim ReportFiles As ArrayList
     ''' <summary>
-    ''' Same as ReportFiles: untyped items and Nothing until a list is created.
+    ''' Untyped items, like ReportFiles; the list is created here, so GetProfiles can clear and
+    ''' fill it.
     ''' </summary>
-    Dim GlobalProfiles As ArrayList
+    Dim GlobalProfiles As New ArrayList
     ''' <summary>
     ''' Starts as IntPtr.Zero until a value is stored.
     ''' </summary>

@@ -25,37 +25,37 @@ Public Class fStreamReader
         ' Each stored number is the item index of its list, so the order of the Items in each
         ' combo box is the file format. Reordering or inserting items changes what existing files
         ' mean, and a stored index past the last item makes SelectedIndex throw.
-        BDAType = LeerINI(iniFile, "StreamReader", "BDAType", 0)
+        BDAType = INI.IniGet(iniFile, "StreamReader", "BDAType", 0)
         cBDAType.SelectedIndex = BDAType
-        Modulation = LeerINI(iniFile, "StreamReader", "Modulation", 0)
+        Modulation = INI.IniGet(iniFile, "StreamReader", "Modulation", 0)
         cMod.SelectedIndex = Modulation
-        Inversion = LeerINI(iniFile, "StreamReader", "Inversion", 0)
+        Inversion = INI.IniGet(iniFile, "StreamReader", "Inversion", 0)
         cSpectral.SelectedIndex = Inversion
-        pilot = LeerINI(iniFile, "StreamReader", "Pilot", 0)
+        pilot = INI.IniGet(iniFile, "StreamReader", "Pilot", 0)
         cS2Pilot.SelectedIndex = pilot
-        RollOff = LeerINI(iniFile, "StreamReader", "RollOff", 0)
+        RollOff = INI.IniGet(iniFile, "StreamReader", "RollOff", 0)
         cS2rolloff.SelectedIndex = RollOff
         ' The check boxes store CheckState as a number: 0 is unchecked and 1 is checked. The
         ' defaults of 1 start Direct HW Control, Voltage Boost and LNB Power checked.
-        chkDirectHW.CheckState = LeerINI(iniFile, "StreamReader", "HWControl", 1)
-        chkVoltageBoost.CheckState = LeerINI(iniFile, "StreamReader", "VoltBoost", 1)
-        chkTrickApsk.CheckState = LeerINI(iniFile, "StreamReader", "TrickAPSK", 0)
-        chkLnbPower.CheckState = LeerINI(iniFile, "StreamReader", "LNBPower", 1)
-        chkLNBPoweroff.CheckState = LeerINI(iniFile, "StreamReader", "LNBPwrOff", 0)
+        chkDirectHW.CheckState = INI.IniGet(iniFile, "StreamReader", "HWControl", 1)
+        chkVoltageBoost.CheckState = INI.IniGet(iniFile, "StreamReader", "VoltBoost", 1)
+        chkTrickApsk.CheckState = INI.IniGet(iniFile, "StreamReader", "TrickAPSK", 0)
+        chkLnbPower.CheckState = INI.IniGet(iniFile, "StreamReader", "LNBPower", 1)
+        chkLNBPoweroff.CheckState = INI.IniGet(iniFile, "StreamReader", "LNBPwrOff", 0)
         fMain.SendReport("Device configuration readed from the StreamReader.ini", False)
     End Sub
     Private Sub SaveDeviceConfig()
         Dim iniFile As String = RutaSoftware & "StreamReader.ini"
-        GuardarINI(iniFile, "StreamReader", "BDAType", cBDAType.SelectedIndex)
-        GuardarINI(iniFile, "StreamReader", "Modulation", cMod.SelectedIndex)
-        GuardarINI(iniFile, "StreamReader", "Inversion", cSpectral.SelectedIndex)
-        GuardarINI(iniFile, "StreamReader", "Pilot", cS2Pilot.SelectedIndex)
-        GuardarINI(iniFile, "StreamReader", "RollOff", cS2rolloff.SelectedIndex)
-        GuardarINI(iniFile, "StreamReader", "HWControl", chkDirectHW.CheckState)
-        GuardarINI(iniFile, "StreamReader", "VoltBoost", chkVoltageBoost.CheckState)
-        GuardarINI(iniFile, "StreamReader", "TrickAPSK", chkTrickApsk.CheckState)
-        GuardarINI(iniFile, "StreamReader", "LNBPower", chkLnbPower.CheckState)
-        GuardarINI(iniFile, "StreamReader", "LNBPwrOff", chkLNBPoweroff.CheckState)
+        INI.IniWrite(iniFile, "StreamReader", "BDAType", cBDAType.SelectedIndex)
+        INI.IniWrite(iniFile, "StreamReader", "Modulation", cMod.SelectedIndex)
+        INI.IniWrite(iniFile, "StreamReader", "Inversion", cSpectral.SelectedIndex)
+        INI.IniWrite(iniFile, "StreamReader", "Pilot", cS2Pilot.SelectedIndex)
+        INI.IniWrite(iniFile, "StreamReader", "RollOff", cS2rolloff.SelectedIndex)
+        INI.IniWrite(iniFile, "StreamReader", "HWControl", chkDirectHW.CheckState)
+        INI.IniWrite(iniFile, "StreamReader", "VoltBoost", chkVoltageBoost.CheckState)
+        INI.IniWrite(iniFile, "StreamReader", "TrickAPSK", chkTrickApsk.CheckState)
+        INI.IniWrite(iniFile, "StreamReader", "LNBPower", chkLnbPower.CheckState)
+        INI.IniWrite(iniFile, "StreamReader", "LNBPwrOff", chkLNBPoweroff.CheckState)
         fMain.SendReport("Device config. saved!", False)
         Me.Close()
     End Sub

@@ -17,10 +17,10 @@ Public Class fVLC
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         ' These saves must match the Apply button's keys.
-        GuardarINI(RutaConfig, "Player", "path", txtVLCPath.Text)
-        GuardarINI(RutaConfig, "Player", "arg", txtArg.Text)
+        INI.IniWrite(RutaConfig, "Player", "path", txtVLCPath.Text)
+        INI.IniWrite(RutaConfig, "Player", "arg", txtArg.Text)
         ' The CheckState is stored as its numeric value, which the load step reads back.
-        GuardarINI(RutaConfig, "Player", "kHz", chkkHz.CheckState)
+        INI.IniWrite(RutaConfig, "Player", "kHz", chkkHz.CheckState)
 
         Me.Close()
 
@@ -30,10 +30,10 @@ Public Class fVLC
         ' Follows the main window so the dialog never opens behind it.
         Me.TopMost = fMain.TopMost
 
-        txtVLCPath.Text = LeerINI(RutaConfig, "Player", "path", "C:\Program Files\VideoLAN\VLC\vlc.exe")
-        txtArg.Text = LeerINI(RutaConfig, "Player", "arg", "")
+        txtVLCPath.Text = INI.IniGet(RutaConfig, "Player", "path", "C:\Program Files\VideoLAN\VLC\vlc.exe")
+        txtArg.Text = INI.IniGet(RutaConfig, "Player", "arg", "")
         ' Default 0 is Unchecked, so frequencies stay unconverted until the user opts in.
-        chkkHz.CheckState = LeerINI(RutaConfig, "Player", "kHz", 0)
+        chkkHz.CheckState = INI.IniGet(RutaConfig, "Player", "kHz", 0)
     End Sub
 
     Private Sub mVLCdemo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mVLCdemo.Click
@@ -44,9 +44,9 @@ Public Class fVLC
     End Sub
 
     Private Sub btnApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApply.Click
-        GuardarINI(RutaConfig, "Player", "path", txtVLCPath.Text)
-        GuardarINI(RutaConfig, "Player", "arg", txtArg.Text)
-        GuardarINI(RutaConfig, "Player", "kHz", chkkHz.CheckState)
+        INI.IniWrite(RutaConfig, "Player", "path", txtVLCPath.Text)
+        INI.IniWrite(RutaConfig, "Player", "arg", txtArg.Text)
+        INI.IniWrite(RutaConfig, "Player", "kHz", chkkHz.CheckState)
     End Sub
 
     Private Sub btnArg_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnArg.Click

@@ -1,0 +1,88 @@
+''' <summary>
+''' Runs the program's own forms in the test's folder, which holds a copy of the program's folder
+''' (the test runner starts from there, so Application.StartupPath is that folder).
+''' </summary>
+Module Program
+
+    Public ReadOnly Folder As String = Application.StartupPath & "/"
+
+    ''' <summary>
+    ''' A clean program folder: no profiles, reports or ranges, the stand-in card, and an EBS.ini
+    ''' with the given lines (the donation prompt already answered).
+    ''' </summary>
+    Public Sub Fresh(ParamArray ebsLines() As String)
+        For Each sub_ As String In {"profiles", "reports", "ranges"}
+            If Directory.Exists(Folder & sub_) Then Directory.Delete(Folder & sub_, True)
+            Directory.CreateDirectory(Folder & sub_)
+        Next
+        File.Delete(Folder & "streamreader.log")
+        File.Delete(Folder & "StreamReader.ini")
+        Environment.SetEnvironmentVariable("EBS_DVB_CARDS", "Stand-in DVB-S2 card")
+        File.WriteAllText(Folder & "EBS.ini", "[Window]" & vbCrLf & "Height=637" & vbCrLf & "Width=730" & vbCrLf & "[General]" & vbCrLf & "Donation=1" & vbCrLf & String.Join(vbCrLf, ebsLines) & vbCrLf)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the program's main form (its default instance, which the other forms call) and
+    ''' waits until it has loaded.
+    ''' </summary>
+    Public Function Open() As EasyBlindScan.fMain
+        Dim f As EasyBlindScan.fMain = EasyBlindScan.My.MyProject.Forms.fMain
+        f.Show()
+        Pump(Function() f.lblstatus_2.Text = "Ready!")
+        Return f
+    End Function
+
+    ''' <summary>
+    ''' Drops the main form without closing it (closing ends the process, as File > Exit does).
+    ''' </summary>
+    Public Sub Drop()
+        EasyBlindScan.My.MyProject.Forms.fMain.Hide()
+        EasyBlindScan.My.MyProject.Forms.fMain = Nothing
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Lets the forms run until the condition holds; fails after the timeout.
+    ''' </summary>
+    Public Sub Pump(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 20)
+        Dim limit As Date = Now.AddSeconds(seconds)
+        Do Until condition()
+            If Now > limit Then Throw New TimeoutException("condition not reached")
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action; each modal dialog that it opens (MsgBox, InputBox, ShowDialog) is handed
+    ''' to answer, which must close it. Returns the dialogs in the order they came.
+    ''' </summary>
+    Public Function Answering(ByVal action As Action, ByVal answer As Action(Of Form)) As List(Of Form)
+        Dim seen As New List(Of Form)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each d As Form In Application.OpenForms
+                                   If d.Modal AndAlso d.Visible AndAlso Not seen.Contains(d) Then
+                                       seen.Add(d)
+                                       answer(d)
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+        End Try
+        Return seen
+    End Function
+
+    ''' <summary>
+    ''' The message that a MsgBox dialog shows.
+    ''' </summary>
+    Public Function Message(ByVal box As Form) As String
+        Return CStr(box.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
+    End Function
+
+End Module
