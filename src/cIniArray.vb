@@ -39,7 +39,7 @@ Public Class cIniArray
             GuardarLineas(sFileName, Lines)
             Return 1
         Catch ex As Exception
-            DebugLog("IniWrite", ex.Message)
+            Debug.WriteLine("IniWrite: " & ex.Message)
             Return 0
         End Try
     End Function

@@ -550,7 +550,7 @@ Partial Public Class fMain
 
             cSatReports.Items.Clear()
             cSatReports.Items.Add("<unselect>")
-            For Each foundFile As String In My.Computer.FileSystem.GetFiles(func.RutaReports, FileIO.SearchOption.SearchTopLevelOnly, "*.txt")
+            For Each foundFile As String In My.Computer.FileSystem.GetFiles(func.RutaReports, FileIO.SearchOption.SearchTopLevelOnly, "*.txt").OrderBy(Function(f) f)
                 ' A file name shorter than four characters throws and stops the listing, and the
                 ' error is caught below.
                 If IO.Path.GetFileNameWithoutExtension(foundFile).Substring(0, 4) = txtSatPos.Text Then cSatReports.Items.Add(IO.Path.GetFileNameWithoutExtension(foundFile))

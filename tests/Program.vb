@@ -85,4 +85,20 @@ Module Program
         Return CStr(box.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
     End Function
 
+    ''' <summary>
+    ''' A scanner report in the form that LoadSatReport reads; each transponder is
+    ''' "frequency polarization symbol-rate".
+    ''' </summary>
+    Public Sub WriteReport(ByVal name As String, ByVal seconds As Integer, ParamArray transponders() As String)
+        Dim text As New Text.StringBuilder
+        For Each tp As String In transponders
+            Dim f() As String = tp.Split(" "c)
+            text.Append("Frequency: " & f(0) & " Mhz" & vbCrLf & "Symbol rate: " & f(2) & " KS" & vbCrLf & "Polarization: " & f(1) & vbCrLf)
+            text.Append("Spectrum: Normal" & vbCrLf & "Standard/Modulation: DVB-S2/8PSK" & vbCrLf & "FEC: 3/4" & vbCrLf & "RollOff: 0.35" & vbCrLf & "Pilot: On" & vbCrLf)
+            text.Append("Coding mode: CCM" & vbCrLf & "RF-Level: -50 dBm" & vbCrLf & "Signal/Noise: 11.0 dB" & vbCrLf & "Carrier width: 37.13 MHz" & vbCrLf & "BitRate: 61.88 Mbps" & vbCrLf)
+            text.Append(New String("-"c, 40) & vbCrLf)
+        Next
+        File.WriteAllText(Folder & "reports/" & name & ".txt", text.ToString & "Total Scan Time = " & seconds & "s" & vbCrLf)
+    End Sub
+
 End Module
