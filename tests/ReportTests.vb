@@ -2,7 +2,7 @@ Imports System.Drawing
 
 Public Class ReportTests
 
-    Private Shared Function Load(ByVal f As EasyBlindScan.fMain, ByVal report As String) As String()
+    Friend Shared Function Load(ByVal f As EasyBlindScan.fMain, ByVal report As String) As String()
         f.TabControl1.SelectedTab = f.tSatReport
         Pump(Function() f.cSatReports.Enabled And Not f.work_loadsatreport.IsBusy)
         f.lbl_totaltps.Text = ""
@@ -13,7 +13,7 @@ Public Class ReportTests
 
     <Fact>
     Public Sub ComparesWithThePreviousReport()
-        Fresh("CompareReports=1", "CheckSatFeeds=0", "[Report]", "Accuracy=2", "ColorTPNew=" & Color.Red.ToArgb)
+        Fresh("CompareReports=1", "[Report]", "Accuracy=2", "ColorTPNew=" & Color.Red.ToArgb)
         WriteReport("0192_2026-01-02_10.00.00", 7, "10744 H 22000", "12515 H 5632")
         WriteReport("0192_2026-01-01_10.00.00", 5, "10744 H 22000", "11362 H 22000", "11597 V 22000")
         WriteReport("0130_2026-01-03_10.00.00", 5, "10719 V 27500")
@@ -43,7 +43,7 @@ Public Class ReportTests
 
     <Fact>
     Public Sub ClearAllDeletesThisSatellitesReportsAfterYes()
-        Fresh("CheckSatFeeds=0")
+        Fresh()
         WriteReport("0192_2026-01-01_10.00.00", 5, "10744 H 22000")
         WriteReport("0130_2026-01-03_10.00.00", 5, "10719 V 27500")
         Dim f = Open()

@@ -93,7 +93,7 @@ Public Class ScanTests
 
     <Fact>
     Public Sub LoopModeResultsAreFiledByUpdate()
-        Fresh("CheckSatFeeds=0")
+        Fresh()
         Dim f = Open()
         Try
             NewProfile(f, "Astra", "Astra 1", "Horizontal")
