@@ -437,7 +437,7 @@ Partial Public Class fMain
         End If
 
         p.StartInfo.WorkingDirectory = Application.StartupPath
-        p.StartInfo.FileName = "BLScan.exe"
+        p.StartInfo.FileName = IO.Path.Combine(Application.StartupPath, "BLScan.exe")
         p.StartInfo.Arguments = BLArguments
         Select Case Me.cLaunchMode.SelectedIndex
             Case 0

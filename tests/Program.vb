@@ -101,4 +101,25 @@ Module Program
         File.WriteAllText(Folder & "reports/" & name & ".txt", text.ToString & "Total Scan Time = " & seconds & "s" & vbCrLf)
     End Sub
 
+    ''' <summary>
+    ''' A program of our own in the test folder that appends its arguments, a line a run, to
+    ''' name &amp; ".args"; returns its path.
+    ''' </summary>
+    Public Function Recorder(ByVal name As String) As String
+        Dim script As String = Folder & name
+        File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo ""$*"" >> """ & script & ".args""" & vbLf)
+        File.Delete(script & ".args")
+        Process.Start("chmod", "+x " & script).WaitForExit()
+        Return script
+    End Function
+
+    ''' <summary>
+    ''' The argument lines that the recorder has received so far (waits for the first).
+    ''' </summary>
+    Public Function Recorded(ByVal script As String) As String()
+        Pump(Function() File.Exists(script & ".args"))
+        Threading.Thread.Sleep(100)
+        Return File.ReadAllLines(script & ".args")
+    End Function
+
 End Module
