@@ -122,4 +122,38 @@ Module Program
         Return File.ReadAllLines(script & ".args")
     End Function
 
+    Private ReadOnly Work As New Concurrent.BlockingCollection(Of Action)
+    Private ReadOnly Ui As Threading.Thread = StartUi()
+
+    Private Function StartUi() As Threading.Thread
+        Dim t As New Threading.Thread(Sub()
+                                          For Each job As Action In Work.GetConsumingEnumerable()
+                                              job()
+                                          Next
+                                      End Sub) With {.IsBackground = True}
+        t.SetApartmentState(Threading.ApartmentState.STA)
+        t.Start()
+        Return t
+    End Function
+
+    ''' <summary>
+    ''' Runs a test's body on the one thread that holds all the forms, as the program's own UI
+    ''' thread does (the default form instances are per thread).
+    ''' </summary>
+    Public Sub OnUi(ByVal body As Action)
+        Dim failure As Exception = Nothing
+        Dim done As New Threading.ManualResetEventSlim
+        Work.Add(Sub()
+                     Try
+                         body()
+                     Catch ex As Exception
+                         failure = ex
+                     Finally
+                         done.Set()
+                     End Try
+                 End Sub)
+        done.Wait()
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
 End Module

@@ -50,35 +50,39 @@ Public Class SatFeedsTests
 
     <Fact>
     Public Sub SubmittedReportIsFoundByTheLookUp()
-        Dim f = OpenReport()
-        Try
-            Assert.Equal("Inserted it the record successfully ", Submit(f, 2, "News feed"))
-            Assert.Equal(2, f.lstSatReport.Items(0).ImageIndex)
-            Assert.Equal("Update it the record successfully ", Submit(f, 3, "Sport feed & more"))
-            Assert.Equal("Sport feed & more", f.lstSatReport.Items(0).SubItems(13).Text)
+        OnUi(Sub()
+                 Dim f = OpenReport()
+                 Try
+                     Assert.Equal("Inserted it the record successfully ", Submit(f, 2, "News feed"))
+                     Assert.Equal(2, f.lstSatReport.Items(0).ImageIndex)
+                     Assert.Equal("Update it the record successfully ", Submit(f, 3, "Sport feed & more"))
+                     Assert.Equal("Sport feed & more", f.lstSatReport.Items(0).SubItems(13).Text)
 
-            f.chkSatFeedsCheck.Checked = True
-            ReportTests.Load(f, "<unselect>")
-            ReportTests.Load(f, "0192_2026-01-01_10.00.00")
-            Assert.Equal("Sport feed and more", f.lstSatReport.Items(0).SubItems(13).Text)
-            Assert.Equal(3, f.lstSatReport.Items(0).ImageIndex)
-            Assert.Equal("", f.lstSatReport.Items(1).SubItems(13).Text)
-            Assert.Equal(0, f.lstSatReport.Items(1).ImageIndex)
-        Finally
-            Drop()
-        End Try
+                     f.chkSatFeedsCheck.Checked = True
+                     ReportTests.Load(f, "<unselect>")
+                     ReportTests.Load(f, "0192_2026-01-01_10.00.00")
+                     Assert.Equal("Sport feed and more", f.lstSatReport.Items(0).SubItems(13).Text)
+                     Assert.Equal(3, f.lstSatReport.Items(0).ImageIndex)
+                     Assert.Equal("", f.lstSatReport.Items(1).SubItems(13).Text)
+                     Assert.Equal(0, f.lstSatReport.Items(1).ImageIndex)
+                 Finally
+                     Drop()
+                 End Try
+             End Sub)
     End Sub
 
     <Fact>
     Public Sub MissingNoteOrTypeIsRefused()
-        Dim f = OpenReport()
-        Try
-            Assert.Equal("Error: Some report data are not set yet", Submit(f, 2, ""))
-            Assert.Equal("Error: Please select another item in the dropdown menu.", Submit(f, 0, "A note"))
-            Assert.Equal("", f.lstSatReport.Items(0).SubItems(13).Text)
-        Finally
-            Drop()
-        End Try
+        OnUi(Sub()
+                 Dim f = OpenReport()
+                 Try
+                     Assert.Equal("Error: Some report data are not set yet", Submit(f, 2, ""))
+                     Assert.Equal("Error: Please select another item in the dropdown menu.", Submit(f, 0, "A note"))
+                     Assert.Equal("", f.lstSatReport.Items(0).SubItems(13).Text)
+                 Finally
+                     Drop()
+                 End Try
+             End Sub)
     End Sub
 
 End Class

@@ -2,18 +2,20 @@ Public Class StartTests
 
     <Fact>
     Public Sub MainWindowLoadsCardsSatellitesAndProfiles()
-        Fresh()
-        File.WriteAllText(Folder & "profiles/Astra.ini", "[SatInfo]" & vbCrLf & "SatPos=0192" & vbCrLf)
-        Dim f = Open()
-        Try
-            Assert.Equal("Stand-in DVB-S2 card", f.cDevices.Text)
-            Assert.Equal(File.ReadAllLines(Folder & "allsats.txt").Length, f.cSatList.Items.Count)
-            Assert.Equal("Hot Bird 13    [13.0E]", f.cSatList.Items(2))
-            Assert.Equal({"<Multi-Satellite Scanning>", "Astra"}, f.cGlobalProfiles.Items.Cast(Of String).ToArray)
-            Assert.Equal("Astra", f.lstProfiles.Items(0).Text)
-        Finally
-            Drop()
-        End Try
+        OnUi(Sub()
+                 Fresh()
+                 File.WriteAllText(Folder & "profiles/Astra.ini", "[SatInfo]" & vbCrLf & "SatPos=0192" & vbCrLf)
+                 Dim f = Open()
+                 Try
+                     Assert.Equal("Stand-in DVB-S2 card", f.cDevices.Text)
+                     Assert.Equal(File.ReadAllLines(Folder & "allsats.txt").Length, f.cSatList.Items.Count)
+                     Assert.Equal("Hot Bird 13    [13.0E]", f.cSatList.Items(2))
+                     Assert.Equal({"<Multi-Satellite Scanning>", "Astra"}, f.cGlobalProfiles.Items.Cast(Of String).ToArray)
+                     Assert.Equal("Astra", f.lstProfiles.Items(0).Text)
+                 Finally
+                     Drop()
+                 End Try
+             End Sub)
     End Sub
 
 End Class
