@@ -6,6 +6,8 @@ cd "$(dirname "$0")"
 make -s -C stubs/StreamReader || exit 1
 dotnet build tests/EasyBlindScan.Tests.vbproj -nologo -v q || exit 1
 cd tests/bin/Debug
+# A dialog that opens under the pointer can take a click under Mono: keep the pointer in a corner.
+xdotool mousemove 0 0
 passed=0 failed=0
 for class in $(sed -n 's/^Public Class \([A-Za-z]*Tests\)$/\1/p' ../../*.vb); do
     MONO_IOMAP=all timeout 300 mono xunit.console.exe EasyBlindScan.Tests.dll -noappdomain -parallel none -class "EasyBlindScan.Tests.$class" > "$class.log" 2>&1

@@ -575,8 +575,10 @@ Partial Public Class fMain
         End Try
     End Sub
 
-    Private Sub cGlobalProfiles_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cGlobalProfiles.SelectionChangeCommitted
+    Private Sub cGlobalProfiles_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cGlobalProfiles.SelectionChangeCommitted, cGlobalProfiles.DropDown
         'If changed profile name is raised from, save all profile setting before.
+        ' Opening the list saves as well: Mono raises SelectionChangeCommitted only after
+        ' SelectedIndexChanged has loaded the chosen profile into the controls.
         If chkSaveGlobalProfBefore.Checked And Not LastProfileItem = 0 And LostFocusForSave Then
             SaveGlobalProfile(cGlobalProfiles.Items.Item(LastProfileItem), False)
             lblstatus_1.Text = "Auto-Save ON"

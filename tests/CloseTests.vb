@@ -2,7 +2,7 @@ Public Class CloseTests
 
     ''' <summary>
     ''' File > Exit ends the process, so the program runs on its own here and a user's keys
-    ''' (xdotool) choose File > Exit.
+    ''' (xdotool) click File > Exit.
     ''' </summary>
     <Fact>
     Public Sub ExitSavesSettingsOrderAndProfileForTheNextStart()
@@ -24,7 +24,7 @@ Public Class CloseTests
 
                  Dim program = Process.Start(New ProcessStartInfo("mono", "EasyBlindScan.exe") With {.UseShellExecute = False, .WorkingDirectory = Folder})
                  Try
-                     Process.Start("xdotool", "search --sync --onlyvisible --name ""^Easy BlindScan"" windowfocus --sync %1 sleep 1 key --delay 300 alt+f Return").WaitForExit()
+                     Process.Start("xdotool", "search --sync --onlyvisible --name ""^Easy BlindScan"" sleep 1 mousemove --window %1 29 13 click 1 sleep 1 mousemove --window %1 50 37 click 1 mousemove 0 0").WaitForExit()
                      Assert.True(program.WaitForExit(30000))
                  Finally
                      If Not program.HasExited Then program.Kill()

@@ -113,4 +113,31 @@ Public Class ProfileTests
              End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ChoosingAnotherProfileSavesTheOneLeftWhenAutoSaveIsOn()
+        OnUi(Sub()
+                 Fresh()
+                 Dim f = Open()
+                 Try
+                     ScanTests.NewProfile(f, "Astra", "Astra 1", "Horizontal")
+                     ScanTests.NewProfile(f, "HotBird", "Hot Bird", "Vertical")
+                     f.cGlobalProfiles.Text = "Astra"
+                     f.chkSaveGlobalProfBefore.Checked = True
+                     Dim raise = Sub(method As String) f.cGlobalProfiles.GetType.GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.cGlobalProfiles, {EventArgs.Empty})
+                     raise("OnLostFocus")
+                     f.TabControl1.SelectedTab = f.tScan
+                     f.lstScanProf.Items(0).Checked = False
+                     raise("OnDropDown")
+                     f.cGlobalProfiles.Text = "HotBird"
+                     raise("OnSelectionChangeCommitted")
+                     Assert.Equal("Auto-Save ON", f.lblstatus_1.Text)
+                     Dim ini As New EasyBlindScan.cIniArray
+                     Assert.Equal({"Scan0_"}, ini.IniGetSections(Folder & "profiles/Astra.ini").Where(Function(s) s.StartsWith("Scan")).ToArray)
+                     Assert.Equal("0130", ini.IniGet(Folder & "profiles/HotBird.ini", "SatInfo", "SatPos", ""))
+                 Finally
+                     Drop()
+                 End Try
+             End Sub)
+    End Sub
+
 End Class
