@@ -2,10 +2,8 @@ Public Class AboutTests
 
     <Fact>
     Public Sub HelpAboutOpensAndCloses()
-        OnUi(Sub()
-                 Fresh()
-                 Dim f = Open()
-                 Try
+        Fresh()
+        WithMain(Sub(f)
                      Dim shown As String = Nothing
                      Dim dialogs = Answering(Sub() f.AboutEBSToolStripMenuItem.PerformClick(),
                                              Sub(d)
@@ -15,10 +13,7 @@ Public Class AboutTests
                      Assert.IsType(Of EasyBlindScan.fAbout)(Assert.Single(dialogs))
                      Assert.StartsWith("Version ", shown)
                      Assert.False(dialogs(0).Visible)
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
 End Class

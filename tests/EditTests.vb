@@ -6,10 +6,8 @@ Public Class EditTests
 
     <Fact>
     Public Sub SatelliteListAndLnbMenu()
-        OnUi(Sub()
-                 Fresh()
-                 Dim f = Open()
-                 Try
+        Fresh()
+        WithMain(Sub(f)
                      f.cSatList.SelectedIndex = f.cSatList.FindString("Hispasat")
                      Assert.Equal({"3300", "Hispasat 30W"}, {f.txtSatPos.Text, f.txtSatName.Text})
 
@@ -26,18 +24,13 @@ Public Class EditTests
                      Assert.Equal("LBand", f.box6.Text)
                      Assert.Equal({0D, 0D, 0D, 0D, 50000D}, lnb(f.AllowAllFreqToolStripMenuItem))
                      Assert.True(f.nLOF1.Enabled)
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub DiseqcPositionerAndUsalsSite()
-        OnUi(Sub()
-                 Fresh()
-                 Dim f = Open()
-                 Try
+        Fresh()
+        WithMain(Sub(f)
                      f.nDiseqc10.Value = 2
                      Assert.True(f.chkDiseqc10.Checked)
                      f.chkDiseqc10.Checked = False
@@ -68,18 +61,13 @@ Public Class EditTests
                      Assert.Equal({"South", "West"}, {f.cLat.Text, f.cLong.Text})
                      f.cLat.Text = "North"
                      Assert.Equal(34.6D, f.nLat.Value)
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub ScanRangesAddSelectUpdateDeleteAndDrag()
-        OnUi(Sub()
-                 Fresh()
-                 Dim f = Open()
-                 Try
+        Fresh()
+        WithMain(Sub(f)
                      f.cSatList.SelectedIndex = f.cSatList.FindString("Astra 1")
                      f.TabControl1.SelectedTab = f.tScan
                      Dim rows = Function() f.lstScanProf.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & " " & i.SubItems(1).Text & " " & i.SubItems(2).Text & " " & i.SubItems(3).Text).ToArray
@@ -110,18 +98,13 @@ Public Class EditTests
                      Dim target As Drawing.Point = f.lstScanProf.PointToScreen(f.lstScanProf.Items(0).Bounds.Location + New Drawing.Size(5, 5))
                      Raise(f.lstScanProf, "OnDragDrop", New DragEventArgs(New DataObject(f.lstScanProf.Items(1)), 0, target.X, target.Y, DragDropEffects.Move, DragDropEffects.Move))
                      Assert.Equal({"11700-12750 4 2000-30000 Left", "10700-11000 4 2000-30000 Right"}, rows())
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub RangePairsKeepTheirOrder()
-        OnUi(Sub()
-                 Fresh()
-                 Dim f = Open()
-                 Try
+        Fresh()
+        WithMain(Sub(f)
                      f.TabControl1.SelectedTab = f.tScan
                      f.nSteps.Value = 10
                      f.nFecStop.Value = 11000
@@ -141,18 +124,13 @@ Public Class EditTests
                      Assert.Equal({27500D, 27500D}, {f.nSRStart.Value, f.nSRStop.Value})
                      f.nSRStop.Value = 5000
                      Assert.Equal({5000D, 5000D}, {f.nSRStart.Value, f.nSRStop.Value})
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub PredefinedRangesSaveAndLoadBySatID()
-        OnUi(Sub()
-                 Fresh()
-                 Dim f = Open()
-                 Try
+        Fresh()
+        WithMain(Sub(f)
                      ScanTests.NewProfile(f, "Astra", "Astra 1", "Vertical")
                      f.btnSavePredefinedRange.PerformClick()
                      Assert.Equal("Vertical", New EasyBlindScan.cIniArray().IniGet(Folder & "ranges/0192.ini", "Scan0", "Pol", ""))
@@ -162,10 +140,7 @@ Public Class EditTests
                      f.btnRange.PerformClick()
                      Assert.Equal("10700-12750", Assert.Single(f.lstScanProf.Items.Cast(Of ListViewItem)).Text)
                      Assert.Equal("Astra 1", f.txtSatName.Text)
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
 End Class

@@ -16,10 +16,8 @@ Public Class OptionsTests
 
     <Fact>
     Public Sub DeviceSettingsAndDeviceList()
-        OnUi(Sub()
-                 Fresh()
-                 Dim f = Open()
-                 Try
+        Fresh()
+        WithMain(Sub(f)
                      Dim shownPilot As Integer = -1
                      InOptions(f, Sub(o)
                                       o.cBDAType.SelectedIndex = 1
@@ -39,19 +37,14 @@ Public Class OptionsTests
                                       o.btnCancel.PerformClick()
                                   End Sub)
                      Assert.Equal(2, shownPilot)
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub PlayerPagesAndPresets()
-        OnUi(Sub()
-                 Dim player As String = Recorder("ebs-main-player")
-                 Fresh("[Player1]", "path=" & player, "arg=old", "closeapp=0")
-                 Dim f = Open()
-                 Try
+        Dim player As String = Recorder("ebs-main-player")
+        Fresh("[Player1]", "path=" & player, "arg=old", "closeapp=0")
+        WithMain(Sub(f)
                      Dim optionalArg As String = Nothing
                      InOptions(f, Sub(o)
                                       o.tree.SelectedNode = Node(o, "Optional Player")
@@ -75,20 +68,15 @@ Public Class OptionsTests
                                       o.btnSave.PerformClick()
                                   End Sub)
                      Assert.Equal("1", ini.IniGet(Folder & "EBS.ini", "Player", "TSReaderHack", ""))
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub CopyPatternPreviewAndReportSettings()
-        OnUi(Sub()
-                 Fresh("CompareReports=1")
-                 WriteReport("0192_2026-01-01_10.00.00", 5, "10744 H 22000")
-                 WriteReport("0192_2026-01-02_10.00.00", 5, "10744 H 22000", "10760 H 22000")
-                 Dim f = Open()
-                 Try
+        Fresh("CompareReports=1")
+        WriteReport("0192_2026-01-01_10.00.00", 5, "10744 H 22000")
+        WriteReport("0192_2026-01-02_10.00.00", 5, "10744 H 22000", "10760 H 22000")
+        WithMain(Sub(f)
                      ScanTests.NewProfile(f, "Astra", "Astra 1", "Horizontal")
                      ReportTests.Load(f, "0192_2026-01-02_10.00.00")
                      Assert.Equal("0", f.lbl_newtps.Text)
@@ -121,18 +109,13 @@ Public Class OptionsTests
                      Assert.Equal("1", f.lbl_newtps.Text)
                      Assert.Equal(Color.Red.ToArgb, f.lstSatReport.Items(1).ForeColor.ToArgb)
                      Assert.Equal("{0}/{2}", f.inp)
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub OptionsMenuAndLog()
-        OnUi(Sub()
-                 Fresh()
-                 Dim f = Open()
-                 Try
+        Fresh()
+        WithMain(Sub(f)
                      f.AlwaysOnTopToolStripMenuItem.Checked = True
                      Assert.True(f.TopMost)
                      f.AlwaysOnTopToolStripMenuItem.Checked = False
@@ -148,10 +131,7 @@ Public Class OptionsTests
 
                      f.txtReports.GetType.GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtReports, {EventArgs.Empty})
                      Assert.Equal("", f.txtReports.Text)
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     ''' <summary>
@@ -160,10 +140,8 @@ Public Class OptionsTests
     ''' </summary>
     <Fact>
     Public Sub HelpLinksFallBackWithoutABrowser()
-        OnUi(Sub()
-                 Fresh()
-                 Dim f = Open()
-                 Try
+        Fresh()
+        WithMain(Sub(f)
                      Dim shown As New List(Of String)
                      Answering(Sub()
                                    f.DonationsToolStripMenuItem.PerformClick()
@@ -176,10 +154,7 @@ Public Class OptionsTests
                                             d.DialogResult = DialogResult.OK
                                         End Sub)
                      Assert.Equal({"http://satfeeds.info", "http://satfeeds.info/chat/index.php"}, shown)
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
 End Class

@@ -9,10 +9,8 @@ Public Class ProfileTests
 
     <Fact>
     Public Sub NewAndEscapeToggleTheNameBox()
-        OnUi(Sub()
-                 Fresh()
-                 Dim f = Open()
-                 Try
+        Fresh()
+        WithMain(Sub(f)
                      f.btnNewProfile.PerformClick()
                      Assert.Equal(ComboBoxStyle.Simple, f.cGlobalProfiles.DropDownStyle)
                      Assert.Equal("Insert a name here", f.cGlobalProfiles.Text)
@@ -20,18 +18,13 @@ Public Class ProfileTests
                      Assert.Equal(ComboBoxStyle.DropDownList, f.cGlobalProfiles.DropDownStyle)
                      Assert.Equal("New profile canceled.", f.lblstatus_1.Text)
                      Assert.False(f.btnStart.Enabled)
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub SaveChecksNameRangesAndSatID()
-        OnUi(Sub()
-                 Fresh()
-                 Dim f = Open()
-                 Try
+        Fresh()
+        WithMain(Sub(f)
                      f.btnNewProfile.PerformClick()
                      f.cSatList.SelectedIndex = f.cSatList.FindString("Astra 1")
                      Dim messages As New List(Of String)
@@ -56,18 +49,13 @@ Public Class ProfileTests
                      Assert.Equal(4, messages.Count)
                      Assert.Equal("Profile Astra saved!", f.lblstatus_1.Text)
                      Assert.Equal("0192", New EasyBlindScan.cIniArray().IniGet(Folder & "profiles/Astra.ini", "SatInfo", "SatPos", ""))
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub ChooseRenameAndRemoveProfiles()
-        OnUi(Sub()
-                 Fresh()
-                 Dim f = Open()
-                 Try
+        Fresh()
+        WithMain(Sub(f)
                      ScanTests.NewProfile(f, "Astra", "Astra 1", "Horizontal")
                      ScanTests.NewProfile(f, "HotBird", "Hot Bird", "Vertical")
                      f.cGlobalProfiles.Text = "Astra"
@@ -89,36 +77,26 @@ Public Class ProfileTests
                      Assert.Equal("Delete profile: HotBird" & vbCrLf & vbCrLf & "Are you sure?", asked)
                      Assert.False(File.Exists(Folder & "profiles/HotBird.ini"))
                      Assert.DoesNotContain("HotBird", f.cGlobalProfiles.Items.Cast(Of String))
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub ScanSavesTheProfileFirstWhenAutoSaveIsOn()
-        OnUi(Sub()
-                 Fresh()
-                 Dim f = Open()
-                 Try
+        Fresh()
+        WithMain(Sub(f)
                      ScanTests.NewProfile(f, "Astra", "Astra 1", "Horizontal")
                      f.chkSaveGlobalProfBefore.Checked = True
                      f.txtSatName.Text = "Astra 19.2E"
                      f.btnStart.PerformClick()
                      Pump(Function() f.btnStart.Enabled And Not f.work_blscan.IsBusy)
                      Assert.Equal("Astra 19.2E", New EasyBlindScan.cIniArray().IniGet(Folder & "profiles/Astra.ini", "SatInfo", "SatName", ""))
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub ChoosingAnotherProfileSavesTheOneLeftWhenAutoSaveIsOn()
-        OnUi(Sub()
-                 Fresh()
-                 Dim f = Open()
-                 Try
+        Fresh()
+        WithMain(Sub(f)
                      ScanTests.NewProfile(f, "Astra", "Astra 1", "Horizontal")
                      ScanTests.NewProfile(f, "HotBird", "Hot Bird", "Vertical")
                      f.cGlobalProfiles.Text = "Astra"
@@ -134,10 +112,7 @@ Public Class ProfileTests
                      Dim ini As New EasyBlindScan.cIniArray
                      Assert.Equal({"Scan0_"}, ini.IniGetSections(Folder & "profiles/Astra.ini").Where(Function(s) s.StartsWith("Scan")).ToArray)
                      Assert.Equal("0130", ini.IniGet(Folder & "profiles/HotBird.ini", "SatInfo", "SatPos", ""))
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
 End Class

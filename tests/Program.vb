@@ -156,4 +156,18 @@ Module Program
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
+    ''' <summary>
+    ''' Opens the main form on the UI thread, runs the steps on it and drops it again.
+    ''' </summary>
+    Public Sub WithMain(ByVal steps As Action(Of EasyBlindScan.fMain))
+        OnUi(Sub()
+                 Dim f = Open()
+                 Try
+                     steps(f)
+                 Finally
+                     Drop()
+                 End Try
+             End Sub)
+    End Sub
+
 End Module

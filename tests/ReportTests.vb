@@ -13,13 +13,11 @@ Public Class ReportTests
 
     <Fact>
     Public Sub ComparesWithThePreviousReport()
-        OnUi(Sub()
-                 Fresh("CompareReports=1", "[Report]", "Accuracy=2", "ColorTPNew=" & Color.Red.ToArgb)
-                 WriteReport("0192_2026-01-02_10.00.00", 7, "10744 H 22000", "12515 H 5632")
-                 WriteReport("0192_2026-01-01_10.00.00", 5, "10744 H 22000", "11362 H 22000", "11597 V 22000")
-                 WriteReport("0130_2026-01-03_10.00.00", 5, "10719 V 27500")
-                 Dim f = Open()
-                 Try
+        Fresh("CompareReports=1", "[Report]", "Accuracy=2", "ColorTPNew=" & Color.Red.ToArgb)
+        WriteReport("0192_2026-01-02_10.00.00", 7, "10744 H 22000", "12515 H 5632")
+        WriteReport("0192_2026-01-01_10.00.00", 5, "10744 H 22000", "11362 H 22000", "11597 V 22000")
+        WriteReport("0130_2026-01-03_10.00.00", 5, "10719 V 27500")
+        WithMain(Sub(f)
                      ScanTests.NewProfile(f, "Astra", "Astra 1", "Horizontal")
                      Assert.Equal({"<unselect>", "0192_2026-01-01_10.00.00", "0192_2026-01-02_10.00.00"}, f.cSatReports.Items.Cast(Of String).ToArray)
                      Assert.Equal({"10744", "12515"}, Load(f, "0192_2026-01-02_10.00.00"))
@@ -37,20 +35,15 @@ Public Class ReportTests
 
                      Assert.Empty(Load(f, "<unselect>"))
                      Assert.Equal({"0", "UNK"}, {f.lbl_totaltps.Text, f.lbl_newtps.Text})
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub ClearAllDeletesThisSatellitesReportsAfterYes()
-        OnUi(Sub()
-                 Fresh()
-                 WriteReport("0192_2026-01-01_10.00.00", 5, "10744 H 22000")
-                 WriteReport("0130_2026-01-03_10.00.00", 5, "10719 V 27500")
-                 Dim f = Open()
-                 Try
+        Fresh()
+        WriteReport("0192_2026-01-01_10.00.00", 5, "10744 H 22000")
+        WriteReport("0130_2026-01-03_10.00.00", 5, "10719 V 27500")
+        WithMain(Sub(f)
                      ScanTests.NewProfile(f, "Astra", "Astra 1", "Horizontal")
                      f.TabControl1.SelectedTab = f.tSatReport
                      Answering(Sub() f.btnClearAll.PerformClick(), Sub(d) d.DialogResult = DialogResult.No)
@@ -59,10 +52,7 @@ Public Class ReportTests
                      Assert.Equal("Delete all satellite reports" & vbCrLf & vbCrLf & "Are you sure?", Message(asked(0)))
                      Assert.Equal({"0130_2026-01-03_10.00.00.txt"}, Directory.GetFiles(Folder & "reports").Select(Function(r) Path.GetFileName(r)).ToArray)
                      Assert.Equal({"<unselect>"}, f.cSatReports.Items.Cast(Of String).ToArray)
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
 End Class

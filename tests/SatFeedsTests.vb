@@ -37,52 +37,47 @@ Public Class SatFeedsTests
         Return f.lblstatus_1.Text
     End Function
 
-    Private Shared Function OpenReport() As EasyBlindScan.fMain
+    ''' <summary>
+    ''' Runs the steps on the main form with a report shown, its first row chosen and the report
+    ''' panel open.
+    ''' </summary>
+    Private Shared Sub WithReport(ByVal steps As Action(Of EasyBlindScan.fMain))
         Fresh("[Report]", "NickName=tester", "Accuracy=2")
         WriteReport("0192_2026-01-01_10.00.00", 5, "10744 H 22000", "11362 H 22000")
-        Dim f = Open()
-        ScanTests.NewProfile(f, "Astra", "Astra 1", "Horizontal")
-        ReportTests.Load(f, "0192_2026-01-01_10.00.00")
-        f.lstSatReport.Items(0).Selected = True
-        f.btnSendReport.PerformClick()
-        Return f
-    End Function
+        WithMain(Sub(f)
+                     ScanTests.NewProfile(f, "Astra", "Astra 1", "Horizontal")
+                     ReportTests.Load(f, "0192_2026-01-01_10.00.00")
+                     f.lstSatReport.Items(0).Selected = True
+                     f.btnSendReport.PerformClick()
+                     steps(f)
+                 End Sub)
+    End Sub
 
     <Fact>
     Public Sub SubmittedReportIsFoundByTheLookUp()
-        OnUi(Sub()
-                 Dim f = OpenReport()
-                 Try
-                     Assert.Equal("Inserted it the record successfully ", Submit(f, 2, "News feed"))
-                     Assert.Equal(2, f.lstSatReport.Items(0).ImageIndex)
-                     Assert.Equal("Update it the record successfully ", Submit(f, 3, "Sport feed & more"))
-                     Assert.Equal("Sport feed & more", f.lstSatReport.Items(0).SubItems(13).Text)
+        WithReport(Sub(f)
+                       Assert.Equal("Inserted it the record successfully ", Submit(f, 2, "News feed"))
+                       Assert.Equal(2, f.lstSatReport.Items(0).ImageIndex)
+                       Assert.Equal("Update it the record successfully ", Submit(f, 3, "Sport feed & more"))
+                       Assert.Equal("Sport feed & more", f.lstSatReport.Items(0).SubItems(13).Text)
 
-                     f.chkSatFeedsCheck.Checked = True
-                     ReportTests.Load(f, "<unselect>")
-                     ReportTests.Load(f, "0192_2026-01-01_10.00.00")
-                     Assert.Equal("Sport feed and more", f.lstSatReport.Items(0).SubItems(13).Text)
-                     Assert.Equal(3, f.lstSatReport.Items(0).ImageIndex)
-                     Assert.Equal("", f.lstSatReport.Items(1).SubItems(13).Text)
-                     Assert.Equal(0, f.lstSatReport.Items(1).ImageIndex)
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                       f.chkSatFeedsCheck.Checked = True
+                       ReportTests.Load(f, "<unselect>")
+                       ReportTests.Load(f, "0192_2026-01-01_10.00.00")
+                       Assert.Equal("Sport feed and more", f.lstSatReport.Items(0).SubItems(13).Text)
+                       Assert.Equal(3, f.lstSatReport.Items(0).ImageIndex)
+                       Assert.Equal("", f.lstSatReport.Items(1).SubItems(13).Text)
+                       Assert.Equal(0, f.lstSatReport.Items(1).ImageIndex)
+                   End Sub)
     End Sub
 
     <Fact>
     Public Sub MissingNoteOrTypeIsRefused()
-        OnUi(Sub()
-                 Dim f = OpenReport()
-                 Try
-                     Assert.Equal("Error: Some report data are not set yet", Submit(f, 2, ""))
-                     Assert.Equal("Error: Please select another item in the dropdown menu.", Submit(f, 0, "A note"))
-                     Assert.Equal("", f.lstSatReport.Items(0).SubItems(13).Text)
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+        WithReport(Sub(f)
+                       Assert.Equal("Error: Some report data are not set yet", Submit(f, 2, ""))
+                       Assert.Equal("Error: Please select another item in the dropdown menu.", Submit(f, 0, "A note"))
+                       Assert.Equal("", f.lstSatReport.Items(0).SubItems(13).Text)
+                   End Sub)
     End Sub
 
 End Class

@@ -20,10 +20,8 @@ Public Class ScanTests
 
     <Fact>
     Public Sub SingleScanFilesTheReportAndShowsItsRows()
-        OnUi(Sub()
-                 Fresh()
-                 Dim f = Open()
-                 Try
+        Fresh()
+        WithMain(Sub(f)
                      NewProfile(f, "Astra", "Astra 1", "Horizontal")
                      Assert.True(f.btnStart.Enabled)
                      f.btnStart.PerformClick()
@@ -35,18 +33,13 @@ Public Class ScanTests
                      Assert.Equal(Path.GetFileNameWithoutExtension(filed(0)), f.cSatReports.Text)
                      Assert.Equal({"10744", "11362", "12515"}, f.lstSatReport.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray)
                      Assert.Equal("5632", f.lstSatReport.Items(2).SubItems(1).Text)
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub MultiSatelliteRunScansTheCheckedProfilesInTurn()
-        OnUi(Sub()
-                 Fresh()
-                 Dim f = Open()
-                 Try
+        Fresh()
+        WithMain(Sub(f)
                      NewProfile(f, "Astra", "Astra 1", "Horizontal")
                      NewProfile(f, "HotBird", "Hot Bird", "Vertical")
                      NewProfile(f, "Other", "Astra 2", "Vertical")
@@ -70,18 +63,13 @@ Public Class ScanTests
                      f.ConfigToolStripMenuItem.PerformClick()
                      Assert.Equal({"Other", "0282"}, {f.cGlobalProfiles.Text, f.txtSatPos.Text})
                      Assert.Same(f.tConfig, f.TabControl1.SelectedTab)
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub StopEndsTheMultiSatelliteLoopAfterTheCurrentScan()
-        OnUi(Sub()
-                 Fresh()
-                 Dim f = Open()
-                 Try
+        Fresh()
+        WithMain(Sub(f)
                      NewProfile(f, "Astra", "Astra 1", "Horizontal")
                      f.cGlobalProfiles.SelectedIndex = 0
                      f.btnUpdateSatprof.PerformClick()
@@ -98,18 +86,13 @@ Public Class ScanTests
                      Application.DoEvents()
                      Assert.Equal(times, CInt(f.lstProfiles.Items(0).Tag))
                      Assert.Equal("Done. (" & times & " times)", f.lstProfiles.Items(0).SubItems(1).Text)
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub LoopModeResultsAreFiledByUpdate()
-        OnUi(Sub()
-                 Fresh()
-                 Dim f = Open()
-                 Try
+        Fresh()
+        WithMain(Sub(f)
                      NewProfile(f, "Astra", "Astra 1", "Horizontal")
                      f.TabControl1.SelectedTab = f.tConfig
                      f.chkLoop.Checked = True
@@ -122,10 +105,7 @@ Public Class ScanTests
                      Assert.Equal({"0192_LOOP_001.txt"}, Directory.GetFiles(Folder & "reports").Select(Function(r) Path.GetFileName(r)).ToArray)
                      Assert.Equal("0192_LOOP_001", f.cSatReports.Text)
                      Pump(Function() f.lbl_totaltps.Text = "3")
-                 Finally
-                     Drop()
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
 End Class
