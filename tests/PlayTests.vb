@@ -13,16 +13,20 @@ Public Class PlayTests
                  End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Copies with the pattern of the EBS.ini that the program ships with (a new user has saved none).
+    ''' </summary>
     <Fact>
-    Public Sub CopyUsesThePatternOnTheSelectedRows()
+    Public Sub CopyUsesTheShippedPatternOnTheSelectedRows()
+        Dim shipped As String = Array.Find(File.ReadAllLines(Folder & "../../../src/EBS.ini"), Function(l) l.StartsWith("CopyPattern="))
         WithReport(Sub(f)
                        Assert.False(f.CopyToolStripMenuItem.Enabled)
                        f.lstSatReport.Items(0).Selected = True
                        f.lstSatReport.Items(1).Selected = True
                        f.CopyToolStripMenuItem.PerformClick()
-                       Assert.Equal("10744 H 22000 3/4 [0192 Astra 1]" & vbCrLf & "11362 V 27500 3/4 [0192 Astra 1]" & vbCrLf, Clipboard.GetText)
+                       Assert.Equal("10744 H 22000 DVB-S2/8PSK 3/4" & vbCrLf & "11362 V 27500 DVB-S2/8PSK 3/4" & vbCrLf, Clipboard.GetText)
                        Assert.Equal("Copied to clipboard", f.lblstatus_1.Text)
-                   End Sub, "CopyPattern={0} {2} {1} {5} [{17} {18}]{13}")
+                   End Sub, shipped)
     End Sub
 
     <Fact>
