@@ -17,8 +17,8 @@ Partial Public Class fMain
                 Me.Left = iAux2
                 Me.Top = iAux
             End If
-            Me.Height = CInt(INI.IniGet(RutaConfig, "Window", "Height", CInt(-1)))
-            Me.Width = CInt(INI.IniGet(RutaConfig, "Window", "Width", CInt(-1)))
+            Me.Height = CInt(INI.IniGet(RutaConfig, "Window", "Height", Me.Height))
+            Me.Width = CInt(INI.IniGet(RutaConfig, "Window", "Width", Me.Width))
             Me.WindowState = INI.IniGet(RutaConfig, "Window", "State", CInt(0))
             ' The report box is fitted inside tReport, with a 28-pixel margin in height and 5 in
             ' width.
@@ -425,38 +425,39 @@ Partial Public Class fMain
         SendReport("TheProcess - BLScan", True)
         Dim p As New Process
 
-        ' This runs off the UI thread and touches controls directly. The check is turned off for
-        ' every control in the process, not just this form.
-        Control.CheckForIllegalCrossThreadCalls = False
-        ' Combo index 0 is the "<Multi-Satellite Scanning>" entry. Only in that mode is the list
-        ' row at iScanItem updated.
-        If cGlobalProfiles.SelectedIndex = 0 Then
-            Dim x As ListViewItem = lstProfiles.Items(iScanItem)
-            x.Tag += 1
-            lstProfiles.Items(iScanItem).SubItems(1).Text = "Scanning ..."
-        End If
+        ' This runs off the UI thread, so the controls are read and changed on the UI thread
+        ' through Invoke.
+        Me.Invoke(New MethodInvoker(Sub()
+            ' Combo index 0 is the "<Multi-Satellite Scanning>" entry. Only in that mode is the list
+            ' row at iScanItem updated.
+            If cGlobalProfiles.SelectedIndex = 0 Then
+                Dim x As ListViewItem = lstProfiles.Items(iScanItem)
+                x.Tag += 1
+                lstProfiles.Items(iScanItem).SubItems(1).Text = "Scanning ..."
+            End If
 
-        p.StartInfo.WorkingDirectory = Application.StartupPath
-        p.StartInfo.FileName = IO.Path.Combine(Application.StartupPath, "BLScan.exe")
-        p.StartInfo.Arguments = BLArguments
-        Select Case Me.cLaunchMode.SelectedIndex
-            Case 0
-                p.StartInfo.WindowStyle = ProcessWindowStyle.Maximized
-            Case 1
-                p.StartInfo.WindowStyle = ProcessWindowStyle.Minimized
-            Case 2
-                p.StartInfo.WindowStyle = ProcessWindowStyle.Normal
-            Case Else
-                p.StartInfo.WindowStyle = ProcessWindowStyle.Normal
-        End Select
+            p.StartInfo.WorkingDirectory = Application.StartupPath
+            p.StartInfo.FileName = IO.Path.Combine(Application.StartupPath, "BLScan.exe")
+            p.StartInfo.Arguments = BLArguments
+            Select Case Me.cLaunchMode.SelectedIndex
+                Case 0
+                    p.StartInfo.WindowStyle = ProcessWindowStyle.Maximized
+                Case 1
+                    p.StartInfo.WindowStyle = ProcessWindowStyle.Minimized
+                Case 2
+                    p.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+                Case Else
+                    p.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+            End Select
 
-        SendReport("Shell execute: " & CStr(Not chkViewDOSWindow.Checked), True)
-        ' Redirecting standard input and output requires UseShellExecute to be False. All four
-        ' settings follow the same checkbox so they stay consistent.
-        p.StartInfo.UseShellExecute = Not chkViewDOSWindow.Checked
-        p.StartInfo.CreateNoWindow = chkViewDOSWindow.Checked
-        p.StartInfo.RedirectStandardInput = Me.chkViewDOSWindow.Checked
-        p.StartInfo.RedirectStandardOutput = Me.chkViewDOSWindow.Checked
+            SendReport("Shell execute: " & CStr(Not chkViewDOSWindow.Checked), True)
+            ' Redirecting standard input and output requires UseShellExecute to be False. All four
+            ' settings follow the same checkbox so they stay consistent.
+            p.StartInfo.UseShellExecute = Not chkViewDOSWindow.Checked
+            p.StartInfo.CreateNoWindow = chkViewDOSWindow.Checked
+            p.StartInfo.RedirectStandardInput = Me.chkViewDOSWindow.Checked
+            p.StartInfo.RedirectStandardOutput = Me.chkViewDOSWindow.Checked
+        End Sub))
         p.Start()
 
         p.PriorityClass = ProcessPriorityClass.Normal
@@ -464,7 +465,7 @@ Partial Public Class fMain
 
         ' Standard output is read to the end before WaitForExit. Waiting first could block for
         ' good once the pipe buffer fills.
-        If chkViewDOSWindow.Checked Then DOSOutput = p.StandardOutput.ReadToEnd()
+        If p.StartInfo.RedirectStandardOutput Then DOSOutput = p.StandardOutput.ReadToEnd()
 
         p.WaitForExit()
 
@@ -472,9 +473,11 @@ Partial Public Class fMain
         ExitCode = p.ExitCode
         p.Dispose()
 
-        If cGlobalProfiles.SelectedIndex = 0 Then
-            lstProfiles.Items(iScanItem).SubItems(1).Text = "Done. (" & lstProfiles.Items(iScanItem).Tag & " times)"
-        End If
+        Me.Invoke(New MethodInvoker(Sub()
+            If cGlobalProfiles.SelectedIndex = 0 Then
+                lstProfiles.Items(iScanItem).SubItems(1).Text = "Done. (" & lstProfiles.Items(iScanItem).Tag & " times)"
+            End If
+        End Sub))
     End Sub
 #End Region
 

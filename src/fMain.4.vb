@@ -89,11 +89,11 @@ Partial Public Class fMain
                 INI.IniWrite(ProfileFile, INISection, "MinSNR2", nMinSNRDVBS2.Value)
 
 
-                ' Removing the decimal separator stores the value as digits only. The loader puts
-                ' the separator back before the last character, so a round trip holds only for one
-                ' decimal digit: 40.4 is stored as "404" and read back as "40" + separator + "4".
-                INI.IniWrite(ProfileFile, INISection, "Lat", Replace(nLat.Value, Application.CurrentCulture.NumberFormat.NumberDecimalSeparator, ""))
-                INI.IniWrite(ProfileFile, INISection, "Long", Replace(nLong.Value, Application.CurrentCulture.NumberFormat.NumberDecimalSeparator, ""))
+                ' The value is stored in tenths, as digits only (the controls show one decimal). The
+                ' loader puts the separator back before the last character: 40.4 is stored as "404"
+                ' and read back as "40" + separator + "4".
+                INI.IniWrite(ProfileFile, INISection, "Lat", CInt(nLat.Value * 10))
+                INI.IniWrite(ProfileFile, INISection, "Long", CInt(nLong.Value * 10))
 
                 INI.IniWrite(ProfileFile, INISection, "StartWait", nStartWait.Value)
 
@@ -280,14 +280,14 @@ Partial Public Class fMain
                     End If
                 End If
 
-                cIniFormat.SelectedIndex = INI.IniGet(ProfileFile, INISection, "IniFormat", "")
+                cIniFormat.SelectedIndex = INI.IniGet(ProfileFile, INISection, "IniFormat", 1)
                 cInfoFormat.SelectedIndex = INI.IniGet(ProfileFile, INISection, "InfoFormat", 1)
 
                 nMinSNRDVBS.Value = INI.IniGet(ProfileFile, INISection, "MinSNR1", -100)
                 nMinSNRDVBS2.Value = INI.IniGet(ProfileFile, INISection, "MinSNR2", -100)
 
-                Dim nLatIniStr As String = INI.IniGet(ProfileFile, INISection, "Lat", nLat.Value)
-                Dim nLongIniStr As String = INI.IniGet(ProfileFile, INISection, "Long", nLong.Value)
+                Dim nLatIniStr As String = INI.IniGet(ProfileFile, INISection, "Lat", CInt(nLat.Value * 10))
+                Dim nLongIniStr As String = INI.IniGet(ProfileFile, INISection, "Long", CInt(nLong.Value * 10))
 
                 ' This reverses the save: the current culture's separator goes in before the final
                 ' digit, so "404" becomes 40.4 on a dot culture or 40,4 on a comma culture.
@@ -399,9 +399,8 @@ Partial Public Class fMain
         ' Only top-level .txt files in the reports folder are considered.
         For Each FoundFile In My.Computer.FileSystem.GetFiles(RutaReports, FileIO.SearchOption.SearchTopLevelOnly, "*.txt")
             ' A report belongs to the position when the first four characters of its file name
-            ' exactly match txtSatPos. A name shorter than four characters makes Substring throw,
-            ' and nothing here catches it.
-            If Path.GetFileNameWithoutExtension(FoundFile).Substring(0, 4) = txtSatPos.Text Then File.Delete(FoundFile)
+            ' exactly match txtSatPos. A shorter name is compared whole.
+            If Strings.Left(Path.GetFileNameWithoutExtension(FoundFile), 4) = txtSatPos.Text Then File.Delete(FoundFile)
         Next
         ' The combo box is reset to just "<unselect>", with no check of which files remain on
         ' disk.

@@ -457,6 +457,8 @@ Partial Public Class fMain
             Dim StepRange As String
             Dim TotalTime As Long
             For i As Integer = 0 To lstScanProf.Items.Count - 1
+                ' Unchecked ranges are not scanned, so they add no time.
+                If Not lstScanProf.Items(i).Checked Then Continue For
                 StepArray = Split(lstScanProf.Items(i).Text, "-")
                 SymbolRateArray = Split(lstScanProf.Items(i).SubItems.Item(2).Text, "-")
                 StepRange = lstScanProf.Items(i).SubItems.Item(1).Text
@@ -529,18 +531,17 @@ Partial Public Class fMain
     End Sub
 
     Private Sub work_blscan_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles work_blscan.DoWork
-        ' This lets the worker thread set control properties here and in TheProcess without the
-        ' cross-thread InvalidOperationException.
-        Control.CheckForIllegalCrossThreadCalls = False
+        ' The worker thread reaches the controls here and in TheProcess through Invoke, on the UI
+        ' thread.
 
         ' This path is built from txtReportTxt, which may differ from RutaReports. The completion
         ' handler relies on this file to decide whether a result exists.
-        Dim IniFile As String = txtReportTxt.Text & txtSatPos.Text & ".txt"
+        Dim IniFile As String = Me.Invoke(New Func(Of String)(Function() txtReportTxt.Text & txtSatPos.Text & ".txt"))
         If System.IO.File.Exists(IniFile) Then
             System.IO.File.Delete(IniFile)
         End If
 
-        lblstatus_2.ForeColor = Color.Black
+        Me.Invoke(New MethodInvoker(Sub() lblstatus_2.ForeColor = Color.Black))
         TheProcess()
     End Sub
 
@@ -551,9 +552,8 @@ Partial Public Class fMain
             cSatReports.Items.Clear()
             cSatReports.Items.Add("<unselect>")
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(func.RutaReports, FileIO.SearchOption.SearchTopLevelOnly, "*.txt").OrderBy(Function(f) f)
-                ' A file name shorter than four characters throws and stops the listing, and the
-                ' error is caught below.
-                If IO.Path.GetFileNameWithoutExtension(foundFile).Substring(0, 4) = txtSatPos.Text Then cSatReports.Items.Add(IO.Path.GetFileNameWithoutExtension(foundFile))
+                ' A file name shorter than four characters is compared whole.
+                If Strings.Left(IO.Path.GetFileNameWithoutExtension(foundFile), 4) = txtSatPos.Text Then cSatReports.Items.Add(IO.Path.GetFileNameWithoutExtension(foundFile))
             Next
 
             If chkLoop.Checked = True Then

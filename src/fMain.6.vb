@@ -33,12 +33,12 @@ Partial Public Class fMain
                     End If
 
                     If iLastItemScanned > lstProfiles.Items.Count - 1 Then
-                        If chkLoopScan.Checked Then
+                        If chkLoopScan.Checked And lstProfiles.CheckedItems.Count > 0 Then
                             Call SendReport("Infinite LOOP ON ...", True)
                             iLastItemScanned = 0
                             ' Restarts the For from index 0, which is why the loop is wrapped in a
-                            ' Do. Without looping the run ends once the index passes the last
-                            ' profile.
+                            ' Do. Without looping, or with no profile checked, the run ends once the
+                            ' index passes the last profile.
                             Continue Do
                         Else
                             Call SendReport("End Multi-Scan.", True)
@@ -232,7 +232,7 @@ Partial Public Class fMain
                     .TabControl1.SelectedIndex = 4
 
                 Catch ex As Exception
-
+                    SendReport("cGlobalProfiles_SelectedIndexChanged() " & Err.Description, False)
                 End Try
 
             End With
@@ -566,11 +566,11 @@ Partial Public Class fMain
             End If
 
         Catch ex As Exception
+            SendReport("Error deleting profile (" & cGlobalProfiles.Text & ")", False)
+            SendReport(Err.Description, False)
             LastProfile = ""
             cGlobalProfiles.Text = LastProfile
             btnRemoveProf.Enabled = False
-            SendReport("Error deleting profile (" & cGlobalProfiles.Text & ")", False)
-            SendReport(Err.Description, False)
             Beep()
         End Try
     End Sub

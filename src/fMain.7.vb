@@ -380,10 +380,16 @@ Partial Public Class fMain
         ' Cancel returns an empty string, which leaves the profile unchanged, as does an unchanged
         ' name.
         If NewProfileName <> String.Empty And NewProfileName <> cGlobalProfiles.Text Then
-            Rename(RutaProfiles & cGlobalProfiles.Text & ".ini", RutaProfiles & NewProfileName & ".ini")
-            ' LastProfile is set before GetProfiles runs.
-            LastProfile = NewProfileName
-            GetProfiles(False)
+            Try
+                ' Rename throws when a profile of the new name already exists.
+                Rename(RutaProfiles & cGlobalProfiles.Text & ".ini", RutaProfiles & NewProfileName & ".ini")
+                ' LastProfile is set before GetProfiles runs.
+                LastProfile = NewProfileName
+                GetProfiles(False)
+            Catch ex As Exception
+                SendReport("Error renaming profile (" & cGlobalProfiles.Text & "): " & Err.Description, False)
+                Beep()
+            End Try
         End If
         Me.TopMost = AlwaysOnTopToolStripMenuItem.Checked
     End Sub

@@ -75,8 +75,8 @@ Partial Public Class fMain
                     IPolS = 1
             End Select
 
-            ' These values go into the query string as they are, so a literal "&" would start a
-            ' new parameter. Replacing it with "and" keeps each field in one piece.
+            ' A literal "&" in these values is sent as "and". The typed values are escaped when the
+            ' query string is built.
             Dim sDishInfo As String = Replace(Trim(txtDishInfo.Text), "&", "and")
 
             Dim sCountry As String = Replace(Trim(cCountryRep.Text), "&", "and")
@@ -114,7 +114,7 @@ Partial Public Class fMain
 
                 ' Parameters are positional. report carries the note, btype carries the cFrecType
                 ' index, and version carries the application version.
-                sPar = String.Format("?satid={0}&freq={1}&pol={2}&sr={3}&fec={4}&modu={5}&inver={6}&rolloff={7}&pilot={8}&codemode={9}&rflevel={10}&snr={11}&version={12}&report={13}&btype={14}&user={15}&carrier={16}&bitrate={17}&dish={18}&country={19}&city={20}&dvbcard={21}", sSatID, sFrecuencia, sPol, sSR, sFEC, sMod, sIn, sROL, sPil, sCodeMod, sRFLevel, sSNR, My.Application.Info.Version.ToString, sNote, lType, txtNick.Text, sCarrierLock, sBitRate, sDishInfo, sCountry, sCity, sDvbCard)
+                sPar = String.Format("?satid={0}&freq={1}&pol={2}&sr={3}&fec={4}&modu={5}&inver={6}&rolloff={7}&pilot={8}&codemode={9}&rflevel={10}&snr={11}&version={12}&report={13}&btype={14}&user={15}&carrier={16}&bitrate={17}&dish={18}&country={19}&city={20}&dvbcard={21}", sSatID, sFrecuencia, sPol, sSR, sFEC, sMod, sIn, sROL, sPil, sCodeMod, sRFLevel, sSNR, My.Application.Info.Version.ToString, Uri.EscapeDataString(sNote), lType, Uri.EscapeDataString(txtNick.Text), sCarrierLock, sBitRate, Uri.EscapeDataString(sDishInfo), Uri.EscapeDataString(sCountry), Uri.EscapeDataString(sCity), Uri.EscapeDataString(sDvbCard))
                 ' A failed request returns an error number as text, which matches none of the
                 ' tokens below and ends in the unknown-error branch.
                 sTabOK = GetHTML(URL & sPar, useragent)
@@ -198,39 +198,40 @@ Partial Public Class fMain
             myHttpWebRequestWithDisplayName.UseDefaultCredentials = True
             myHttpWebRequestWithDisplayName.Timeout = 6000
 
-            Dim myHttpWebResponse As HttpWebResponse = CType(myHttpWebRequestWithDisplayName.GetResponse, HttpWebResponse)
+            Using myHttpWebResponse As HttpWebResponse = CType(myHttpWebRequestWithDisplayName.GetResponse, HttpWebResponse)
 
-            'Obtenemos la respuesta en binario y la ponemos en el stream para poder leerla
-            mStream = myHttpWebResponse.GetResponseStream()
-            mStreamReader = New StreamReader(mStream)
+                'Obtenemos la respuesta en binario y la ponemos en el stream para poder leerla
+                mStream = myHttpWebResponse.GetResponseStream()
+                mStreamReader = New StreamReader(mStream)
 
-            ' A VB array bound of 256 gives 257 elements, and each read fills at most 256.
-            Dim chars(256) As Char
-            Dim len As Integer
-            len = mStreamReader.Read(chars, 0, 256)
-
-            instr = ""
-            ' Read returns 0 at the end of the stream, so this loop appends every chunk until
-            ' then.
-            While len > 0
-                Dim str As New [String](chars, 0, len)
-                instr += str
+                ' A VB array bound of 256 gives 257 elements, and each read fills at most 256.
+                Dim chars(256) As Char
+                Dim len As Integer
                 len = mStreamReader.Read(chars, 0, 256)
-            End While
 
-            mStreamReader.Close()
-            mStream.Close()
-            myHttpWebResponse.Close()
+                instr = ""
+                ' Read returns 0 at the end of the stream, so this loop appends every chunk until
+                ' then.
+                While len > 0
+                    Dim str As New [String](chars, 0, len)
+                    instr += str
+                    len = mStreamReader.Read(chars, 0, 256)
+                End While
 
-            Dim headers As String = myHttpWebResponse.Headers.ToString
-            Dim codeStatus As String = CInt(myHttpWebResponse.StatusCode)
-            'Acciones finales
-            SendReport("HTTPCall USERAGENT" & vbCrLf & myHttpWebRequestWithDisplayName.UserAgent, True)
-            SendReport("HTTPCall StatusCODE" & vbCrLf & codeStatus, True)
-            SendReport("HTTPCall GET" & vbCrLf & headers, True)
-            SendReport("HTTPCall RETURN" & vbCrLf & instr, True)
+                mStreamReader.Close()
+                mStream.Close()
+                myHttpWebResponse.Close()
 
-            Return instr
+                Dim headers As String = myHttpWebResponse.Headers.ToString
+                Dim codeStatus As String = CInt(myHttpWebResponse.StatusCode)
+                'Acciones finales
+                SendReport("HTTPCall USERAGENT" & vbCrLf & myHttpWebRequestWithDisplayName.UserAgent, True)
+                SendReport("HTTPCall StatusCODE" & vbCrLf & codeStatus, True)
+                SendReport("HTTPCall GET" & vbCrLf & headers, True)
+                SendReport("HTTPCall RETURN" & vbCrLf & instr, True)
+
+                Return instr
+            End Using
 
         Catch ex As Exception
 
@@ -504,11 +505,8 @@ Partial Public Class fMain
 
     Private Sub work_sendreport_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles work_sendreport.DoWork
 
-        ' This lets SetReportSQL read and write form controls from the worker thread without a
-        ' cross-thread InvalidOperationException.
-        Me.CheckForIllegalCrossThreadCalls = False
-
-        SetReportSQL(1)
+        ' SetReportSQL reads and writes form controls, so it runs on the UI thread.
+        Me.Invoke(New MethodInvoker(Sub() SetReportSQL(1)))
 
     End Sub
 
@@ -516,6 +514,7 @@ Partial Public Class fMain
 
         ' Submit is re-enabled whatever the outcome of the report.
         btnSubmit.Enabled = True
+        If e.Error IsNot Nothing Then lblstatus_1.Text = "Error: " & e.Error.Message
 
     End Sub
 
@@ -625,11 +624,9 @@ Partial Public Class fMain
     ''' <remarks></remarks>
     Private Sub work_loadsatreport_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles work_loadsatreport.DoWork
 
-        ' LoadSatReport reads and fills controls from the worker thread. cSatReports is re-enabled
-        ' in RunWorkerCompleted.
-        Me.CheckForIllegalCrossThreadCalls = False
-
-        LoadSatReport(cSatReports.Text)
+        ' LoadSatReport reads and fills controls, so it runs on the UI thread. cSatReports is
+        ' re-enabled in RunWorkerCompleted.
+        Me.Invoke(New MethodInvoker(Sub() LoadSatReport(cSatReports.Text)))
 
     End Sub
 

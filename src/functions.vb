@@ -416,11 +416,12 @@ L0:
             If SubCarpeta <> String.Empty Then
                 SubCarpeta = "\" & SubCarpeta
             End If
-            Dim miClave As Microsoft.Win32.RegistryKey = Raiz.CreateSubKey("Software\Obvitro-Software\" & My.Application.Info.Title & SubCarpeta)
-            miClave.SetValue(Titulo, Parametro)
-            SubCarpeta = ""
-            DebugLog("GuardarREG", "Titulo: " & Titulo & vbCrLf & "Parametro: " & Parametro & vbCrLf & "Subkey:" & miClave.ToString)
-            Return True
+            Using miClave As Microsoft.Win32.RegistryKey = Raiz.CreateSubKey("Software\Obvitro-Software\" & My.Application.Info.Title & SubCarpeta)
+                miClave.SetValue(Titulo, Parametro)
+                SubCarpeta = ""
+                DebugLog("GuardarREG", "Titulo: " & Titulo & vbCrLf & "Parametro: " & Parametro & vbCrLf & "Subkey:" & miClave.ToString)
+                Return True
+            End Using
         Catch
             SubCarpeta = ""
             DebugLog("GuardarREG", Err.Description)

@@ -61,12 +61,23 @@ Public Class ProfileTests
                      f.cGlobalProfiles.Text = "Astra"
                      Assert.Equal("0192", f.txtSatPos.Text)
                      Assert.Equal("Astra 1", f.txtSatName.Text)
+                     f.nLat.Value = 40D
+                     f.nLong.Value = -6D
+                     f.btnSaveProf.PerformClick()
+                     f.cGlobalProfiles.Text = "HotBird"
+                     f.cGlobalProfiles.Text = "Astra"
+                     Assert.Equal({40D, -6D}, {f.nLat.Value, f.nLong.Value})
 
                      Answering(Sub() f.btnRenameProfile.PerformClick(), Sub(d) Reply(d, DialogResult.OK, "Astra 19E"))
                      Assert.True(File.Exists(Folder & "profiles/Astra_19E.ini"))
                      Assert.False(File.Exists(Folder & "profiles/Astra.ini"))
                      Assert.Equal("Astra_19E", f.cGlobalProfiles.Text)
                      Assert.Contains("Astra_19E", f.cGlobalProfiles.Items.Cast(Of String))
+                     f.TopMost = True
+                     Answering(Sub() f.btnRenameProfile.PerformClick(), Sub(d) Reply(d, DialogResult.OK, "HotBird"))
+                     Assert.Equal({"Astra_19E.ini", "HotBird.ini"}, Directory.GetFiles(Folder & "profiles").Select(Function(p) Path.GetFileName(p)).OrderBy(Function(p) p))
+                     Assert.Equal("Astra_19E", f.cGlobalProfiles.Text)
+                     Assert.False(f.TopMost)
 
                      f.cGlobalProfiles.Text = "HotBird"
                      Assert.Equal("0130", f.txtSatPos.Text)

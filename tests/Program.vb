@@ -8,7 +8,8 @@ Module Program
 
     ''' <summary>
     ''' A clean program folder: no profiles, reports or ranges, the stand-in card, and an EBS.ini
-    ''' with the given lines (the donation prompt already answered, no SatFeeds look-up).
+    ''' with the given lines (no window size saved, the donation prompt already answered, no
+    ''' SatFeeds look-up). Controls reached from another thread throw, as under a debugger.
     ''' </summary>
     Public Sub Fresh(ParamArray ebsLines() As String)
         For Each sub_ As String In {"profiles", "reports", "ranges"}
@@ -18,7 +19,8 @@ Module Program
         File.Delete(Folder & "streamreader.log")
         File.Delete(Folder & "StreamReader.ini")
         Environment.SetEnvironmentVariable("EBS_DVB_CARDS", "Stand-in DVB-S2 card")
-        File.WriteAllText(Folder & "EBS.ini", "[Window]" & vbCrLf & "Height=637" & vbCrLf & "Width=730" & vbCrLf & "[General]" & vbCrLf & "Donation=1" & vbCrLf & "CheckSatFeeds=0" & vbCrLf & String.Join(vbCrLf, ebsLines) & vbCrLf)
+        Control.CheckForIllegalCrossThreadCalls = True
+        File.WriteAllText(Folder & "EBS.ini", "[General]" & vbCrLf & "Donation=1" & vbCrLf & "CheckSatFeeds=0" & vbCrLf & String.Join(vbCrLf, ebsLines) & vbCrLf)
     End Sub
 
     ''' <summary>

@@ -35,6 +35,7 @@ Public Class ReportTests
 
                      Assert.Empty(Load(f, "<unselect>"))
                      Assert.Equal({"0", "UNK"}, {f.lbl_totaltps.Text, f.lbl_newtps.Text})
+                     Assert.True(Control.CheckForIllegalCrossThreadCalls)
                  End Sub)
     End Sub
 

@@ -58,16 +58,17 @@ Public Class SatFeedsTests
         WithReport(Sub(f)
                        Assert.Equal("Inserted it the record successfully ", Submit(f, 2, "News feed"))
                        Assert.Equal(2, f.lstSatReport.Items(0).ImageIndex)
-                       Assert.Equal("Update it the record successfully ", Submit(f, 3, "Sport feed & more"))
-                       Assert.Equal("Sport feed & more", f.lstSatReport.Items(0).SubItems(13).Text)
+                       Assert.Equal("Update it the record successfully ", Submit(f, 3, "Sport #1 feed & more"))
+                       Assert.Equal("Sport #1 feed & more", f.lstSatReport.Items(0).SubItems(13).Text)
 
                        f.chkSatFeedsCheck.Checked = True
                        ReportTests.Load(f, "<unselect>")
                        ReportTests.Load(f, "0192_2026-01-01_10.00.00")
-                       Assert.Equal("Sport feed and more", f.lstSatReport.Items(0).SubItems(13).Text)
+                       Assert.Equal("Sport #1 feed and more", f.lstSatReport.Items(0).SubItems(13).Text)
                        Assert.Equal(3, f.lstSatReport.Items(0).ImageIndex)
                        Assert.Equal("", f.lstSatReport.Items(1).SubItems(13).Text)
                        Assert.Equal(0, f.lstSatReport.Items(1).ImageIndex)
+                       Assert.True(Control.CheckForIllegalCrossThreadCalls)
                    End Sub)
     End Sub
 

@@ -33,6 +33,7 @@ Public Class ScanTests
                      Assert.Equal(Path.GetFileNameWithoutExtension(filed(0)), f.cSatReports.Text)
                      Assert.Equal({"10744", "11362", "12515"}, f.lstSatReport.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray)
                      Assert.Equal("5632", f.lstSatReport.Items(2).SubItems(1).Text)
+                     Assert.True(Control.CheckForIllegalCrossThreadCalls)
                  End Sub)
     End Sub
 
@@ -73,8 +74,10 @@ Public Class ScanTests
                      NewProfile(f, "Astra", "Astra 1", "Horizontal")
                      f.cGlobalProfiles.SelectedIndex = 0
                      f.btnUpdateSatprof.PerformClick()
-                     f.SelectAllToolStripMenuItem.PerformClick()
                      f.chkLoopScan.Checked = True
+                     f.btnStart.PerformClick()
+                     Assert.Equal({"-", "Start Blind-Scan!"}, {f.lstProfiles.Items(0).SubItems(1).Text, f.btnStart.Text})
+                     f.SelectAllToolStripMenuItem.PerformClick()
                      f.btnStart.PerformClick()
                      Pump(Function() CInt(f.lstProfiles.Items(0).Tag) >= 2)
                      f.btnStart.PerformClick()

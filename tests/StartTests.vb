@@ -5,6 +5,7 @@ Public Class StartTests
         Fresh()
         File.WriteAllText(Folder & "profiles/Astra.ini", "[SatInfo]" & vbCrLf & "SatPos=0192" & vbCrLf)
         WithMain(Sub(f)
+                     Assert.True(f.ClientSize.Width >= 714 And f.ClientSize.Height >= 599)
                      Assert.Equal("Stand-in DVB-S2 card", f.cDevices.Text)
                      Assert.Equal(File.ReadAllLines(Folder & "allsats.txt").Length, f.cSatList.Items.Count)
                      Assert.Equal("Hot Bird 13    [13.0E]", f.cSatList.Items(2))
