@@ -30,9 +30,8 @@ Partial Public Class fMain
             Me.chkViewDOSWindow.CheckState = INI.IniGet(RutaConfig, "General", "ViewDOS", CInt(0))
             Dim sLat As String = INI.IniGet(RutaConfig, "General", "Lat", CStr(Me.nLat.Value))
             Dim sLong As String = INI.IniGet(RutaConfig, "General", "Long", CStr(Me.nLong.Value))
-            ' The current culture's separator is put back before the last character, so "415"
-            ' becomes "41.5". This round-trips only when the stored value has exactly one digit
-            ' after the separator.
+            ' The values are stored in tenths. The current culture's separator is put back before
+            ' the last character, so "415" becomes "41.5".
             Me.nLat.Value = CDec(sLat.Insert(sLat.Length - 1, Application.CurrentCulture.NumberFormat.NumberDecimalSeparator))
             Me.nLong.Value = CDec(sLong.Insert(sLong.Length - 1, Application.CurrentCulture.NumberFormat.NumberDecimalSeparator))
             LastProfile = INI.IniGet(RutaConfig, "General", "LastProfile", "")
@@ -113,8 +112,8 @@ Partial Public Class fMain
             INI.IniWrite(RutaConfig, "Window", "State", CInt(WindowState))
             INI.IniWrite(RutaConfig, "General", "AlwaysOnTop", CStr(Me.AlwaysOnTopToolStripMenuItem.CheckState))
             INI.IniWrite(RutaConfig, "General", "ViewDOS", CStr(Me.chkViewDOSWindow.CheckState))
-            INI.IniWrite(RutaConfig, "General", "Lat", Replace(CStr(nLat.Value), Application.CurrentCulture.NumberFormat.NumberDecimalSeparator, ""))
-            INI.IniWrite(RutaConfig, "General", "Long", Replace(CStr(nLong.Value), Application.CurrentCulture.NumberFormat.NumberDecimalSeparator, ""))
+            INI.IniWrite(RutaConfig, "General", "Lat", CStr(CInt(nLat.Value * 10)))
+            INI.IniWrite(RutaConfig, "General", "Long", CStr(CInt(nLong.Value * 10)))
             INI.IniWrite(RutaConfig, "General", "LastProfile", cGlobalProfiles.Text)
             INI.IniWrite(RutaConfig, "General", "SaveWhenBlindScan", CStr(chkSaveGlobalProfBefore.CheckState))
             INI.IniWrite(RutaConfig, "General", "AppPath", exePath)

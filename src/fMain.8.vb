@@ -514,7 +514,7 @@ Partial Public Class fMain
 
         ' Submit is re-enabled whatever the outcome of the report.
         btnSubmit.Enabled = True
-        If e.Error IsNot Nothing Then lblstatus_1.Text = "Error: " & e.Error.Message
+        If e.Error IsNot Nothing Then lblstatus_1.Text = "Error: " & e.Error.GetBaseException.Message
 
     End Sub
 
