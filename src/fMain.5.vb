@@ -531,9 +531,6 @@ Partial Public Class fMain
     End Sub
 
     Private Sub work_blscan_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles work_blscan.DoWork
-        ' The worker thread reaches the controls here and in TheProcess through Invoke, on the UI
-        ' thread.
-
         ' This path is built from txtReportTxt, which may differ from RutaReports. The completion
         ' handler relies on this file to decide whether a result exists.
         Dim IniFile As String = Me.Invoke(New Func(Of String)(Function() txtReportTxt.Text & txtSatPos.Text & ".txt"))
