@@ -222,12 +222,12 @@ Partial Public Class fMain
                             ' that CType parses the value where the separator is a comma. The
                             ' whole-MHz value goes into the item's Tag.
                             lFrecuency = Replace(lFrecuency, ".", Application.CurrentCulture.NumberFormat.NumberDecimalSeparator)
-                            Dim lSatIDWp As Long = CType(lFrecuency, Long)
-                            lSatIDWp = Convert.ToInt64(lSatIDWp)
+                            Dim lFrecMHz As Long = CType(lFrecuency, Long)
+                            lFrecMHz = Convert.ToInt64(lFrecMHz)
                             ' Separators are removed so the frequency becomes one integer key for
                             ' the searches. With "." as separator, "11778.500" becomes 11778500.
-                            Dim lSatID As Decimal = CType(Replace(lFrecuency, ".", ""), Decimal)
-                            lSatID = CType(Replace(lSatID, ",", ""), Decimal)
+                            Dim lFrecKey As Decimal = CType(Replace(lFrecuency, ".", ""), Decimal)
+                            lFrecKey = CType(Replace(lFrecKey, ",", ""), Decimal)
 
                             Dim snr As Integer = 0
                             Dim infoadded As String = ""
@@ -235,7 +235,7 @@ Partial Public Class fMain
                                 ' The first four characters of SatID are the satellite position,
                                 ' the same prefix that GetReports matches. A shorter SatID throws
                                 ' and is caught below.
-                                Dim rInfo As String = SearchSatFeedsItem(SatID.Substring(0, 4), lSatID, lPolarizationAbbreviation.Substring(0, 1), dUmbral, False)
+                                Dim rInfo As String = SearchSatFeedsItem(SatID.Substring(0, 4), lFrecKey, lPolarizationAbbreviation.Substring(0, 1), dUmbral, False)
                                 If rInfo <> String.Empty Then
                                     ' The expected reply is "snr|info". A reply without "|" makes
                                     ' ar(1) throw. The snr part is used only when numeric, and it
@@ -256,7 +256,7 @@ Partial Public Class fMain
                                 ' is the "<unselect>" entry.
                                 Dim iSearch As Long = cSatReports.SelectedIndex - 1
                                 If iSearch < 0 Then iSearch = 0
-                                Dim itmpos As String = SearchOnLastItem(cSatReports.Items.Item(iSearch), lSatID, lPolarizationAbbreviation.Substring(0, 1), dUmbral, False)
+                                Dim itmpos As String = SearchOnLastItem(cSatReports.Items.Item(iSearch), lFrecKey, lPolarizationAbbreviation.Substring(0, 1), dUmbral, False)
                                 ' A result of -2 marks a transponder already present and -3 marks
                                 ' a new one, which is counted. Any other result keeps the default
                                 ' colour.
@@ -270,7 +270,7 @@ Partial Public Class fMain
 
                                 ' With True the search returns a count. Only the value from the
                                 ' last filled block is kept, not a sum.
-                                itmpos = SearchOnLastItem(cSatReports.Items.Item(iSearch), lSatID, lPolarizationAbbreviation.Substring(0, 1), dUmbral, True)
+                                itmpos = SearchOnLastItem(cSatReports.Items.Item(iSearch), lFrecKey, lPolarizationAbbreviation.Substring(0, 1), dUmbral, True)
                                 If itmpos >= 1 Then
                                     losttpcount = itmpos
                                 Else
@@ -300,7 +300,7 @@ Partial Public Class fMain
                             lLVI(x).SubItems.Add(infoadded)
                             ' Whole MHz plus the first polarization letter, for example 11778 and
                             ' "H" give "11778H".
-                            lLVI(x).Tag = lSatIDWp & lPolarizationAbbreviation.Substring(0, 1)
+                            lLVI(x).Tag = lFrecMHz & lPolarizationAbbreviation.Substring(0, 1)
                             lLVI(x).ImageIndex = snr
 
                         End If
@@ -427,9 +427,9 @@ Partial Public Class fMain
                 btnStart.Enabled = False
             End If
 
-            ' func.IniFile holds the satellite position, which names the result file deleted
+            ' func.ResultName holds the satellite position, which names the result file deleted
             ' below.
-            func.IniFile = txtSatPos.Text
+            func.ResultName = txtSatPos.Text
 
             If chkSaveGlobalProfBefore.Checked = True Then
                 SaveGlobalProfile(Profile, False)
@@ -500,7 +500,7 @@ Partial Public Class fMain
 
             ' The old result is deleted before the worker starts, so a result file found at
             ' completion comes from this run.
-            If System.IO.File.Exists(func.RutaReports & func.IniFile & ".txt") Then System.IO.File.Delete(func.RutaReports & func.IniFile & ".txt")
+            If System.IO.File.Exists(func.RutaReports & func.ResultName & ".txt") Then System.IO.File.Delete(func.RutaReports & func.ResultName & ".txt")
 
             work_blscan.RunWorkerAsync()
 
@@ -533,9 +533,9 @@ Partial Public Class fMain
     Private Sub work_blscan_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles work_blscan.DoWork
         ' This path is built from txtReportTxt, which may differ from RutaReports. The completion
         ' handler relies on this file to decide whether a result exists.
-        Dim IniFile As String = Me.Invoke(New Func(Of String)(Function() txtReportTxt.Text & txtSatPos.Text & ".txt"))
-        If System.IO.File.Exists(IniFile) Then
-            System.IO.File.Delete(IniFile)
+        Dim ResultFile As String = Me.Invoke(New Func(Of String)(Function() txtReportTxt.Text & txtSatPos.Text & ".txt"))
+        If System.IO.File.Exists(ResultFile) Then
+            System.IO.File.Delete(ResultFile)
         End If
 
         Me.Invoke(New MethodInvoker(Sub() lblstatus_2.ForeColor = Color.Black))
@@ -618,12 +618,12 @@ Partial Public Class fMain
                 lblstatus_2.ForeColor = Color.Red
                 ReportExitCode = "BLScan = Ended abruptly!"
         End Select
-        Dim IniFile As String = txtReportTxt.Text & txtSatPos.Text & ".txt"
+        Dim ResultFile As String = txtReportTxt.Text & txtSatPos.Text & ".txt"
 
         If ShowStatusInfo = True Then
             ' Without a result file LoadSatReport shows nothing for this scan, so the summary is
             ' logged here. When the file exists, the flag stays set for LoadSatReport.
-            If Not System.IO.File.Exists(IniFile) Then
+            If Not System.IO.File.Exists(ResultFile) Then
                 ShowStatusInfo = False
                 SendReport(vbTab & "Transponders found: " & func.TranspondersCount & ", total scan time: " & sTime, False)
                 SendReport("<-- " & ReportExitCode & ". Time running: " & Tiempo & ", N-TP: " & func.TranspondersCount)
@@ -632,12 +632,12 @@ Partial Public Class fMain
         End If
 
         If func.ExitCode = 0 Then
-            If System.IO.File.Exists(IniFile) Then
+            If System.IO.File.Exists(ResultFile) Then
                 Dim fecha As String
                 ' Dots replace colons because ":" is not allowed in file names. The name starts
                 ' with the satellite position, so GetReports lists it again later.
                 fecha = String.Format("{0:yyyy-MM-dd HH.mm.ss}", DateTime.Now)
-                Dim fOrigen As String = IniFile
+                Dim fOrigen As String = ResultFile
                 Dim fDestino As String = func.RutaReports & func.LimpiarCadena(txtSatPos.Text & "_" & fecha & ".txt")
                 If System.IO.File.Exists(fOrigen) Then
                     ' When the scanner writes straight into the report folder the file is moved.

@@ -55,7 +55,7 @@ Partial Public Class fMain
                 Me.btnRun.Enabled = False
             End If
 
-            inp = INI.IniGet(RutaConfig, "General", "CopyPattern", "")
+            CopyPattern = INI.IniGet(RutaConfig, "General", "CopyPattern", "")
 
             Me.txtNick.Text = INI.IniGet(RutaConfig, "Report", "NickName", Environment.UserName)
             Me.txtDishInfo.Text = INI.IniGet(RutaConfig, "Report", "DishInfo", "Undefined")
@@ -460,7 +460,7 @@ Partial Public Class fMain
         p.Start()
 
         p.PriorityClass = ProcessPriorityClass.Normal
-        Hnlblscan = p.Handle
+        BLScanHandle = p.Handle
 
         ' Standard output is read to the end before WaitForExit. Waiting first could block for
         ' good once the pipe buffer fills.

@@ -55,7 +55,7 @@ Partial Public Class fMain
 
     Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
         Clipboard.Clear()
-        Clipboard.SetText(CopyPatternR(inp))
+        Clipboard.SetText(CopyPatternR(CopyPattern))
         lblstatus_1.Text = "Copied to clipboard"
     End Sub
 
@@ -203,7 +203,7 @@ Partial Public Class fMain
     Private Sub PlayInter(ByVal PlayerID As String)
         Dim RutaPlayer As String = INI.IniGet(RutaConfig, PlayerID, "path", "")
         Dim Player_ARG As String = INI.IniGet(RutaConfig, PlayerID, "arg", "")
-        Dim VLC_StreamInt As Integer = CInt(INI.IniGet(RutaConfig, PlayerID, "kHz", CStr(0)))
+        Dim InKHz As Integer = CInt(INI.IniGet(RutaConfig, PlayerID, "kHz", CStr(0)))
         Dim CloseApp As Integer = CInt(INI.IniGet(RutaConfig, PlayerID, "closeapp", CStr(1)))
 
         If lstSatReport.SelectedItems.Count >= 1 Then 'Use Selected vars
@@ -212,14 +212,14 @@ Partial Public Class fMain
                 Dim frec As Long
                 Dim FrecStr As String = String.Empty
                 Dim FR As String = Trim(Replace(lstSatReport.SelectedItems(0).SubItems(0).Text, "Mhz", ""))
-                If VLC_StreamInt = 1 Then
+                If InKHz = 1 Then
                     ' With kHz = 1 the MHz text only loses its decimal separator, so the result is
                     ' in kHz only when the column shows exactly three decimals, e.g. 11727.500
                     ' becomes 11727500.
                     FR = Replace(FR, System.Windows.Forms.Application.CurrentCulture.NumberFormat.NumberDecimalSeparator, "")
                     FrecStr = FR
                 End If
-                If VLC_StreamInt = 0 Then
+                If InKHz = 0 Then
                     ' Converting the text to Long rounds half to even, so 11727.5 gives 11728 and
                     ' 11726.5 gives 11726. A kHz value other than 0 or 1 leaves FrecStr empty.
                     frec = CType(FR, Long)
@@ -249,15 +249,15 @@ Partial Public Class fMain
                 Dim LOFL As String = nLOF1.Value
                 ' The LOF and switch values are multiplied by 1000 only in kHz mode, so they stay
                 ' in the same unit as {0}.
-                If VLC_StreamInt = 1 Then LOFL = CDbl(LOFL) * 1000
+                If InKHz = 1 Then LOFL = CDbl(LOFL) * 1000
 
 
                 Dim LOFH As String = nLOF2.Value
-                If VLC_StreamInt = 1 Then LOFH = CDbl(LOFH) * 1000
+                If InKHz = 1 Then LOFH = CDbl(LOFH) * 1000
 
 
                 Dim TH As String = nLOFSW.Value
-                If VLC_StreamInt = 1 Then TH = CDbl(TH) * 1000
+                If InKHz = 1 Then TH = CDbl(TH) * 1000
 
                 Dim SI As String = txtSatPos.Text
 
@@ -403,7 +403,7 @@ Partial Public Class fMain
         End Try
     End Sub
 
-    Private Sub btnGivePart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmit.Click
+    Private Sub btnSubmit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmit.Click
         ' RunWorkerAsync throws if the worker is already running, so a second click while a report
         ' is being sent is ignored.
         If work_sendreport.IsBusy = False Then

@@ -325,14 +325,14 @@ Partial Public Class fMain
                     nD12Pos.Value = INI.IniGet(ProfileFile, INISection, "Diseqc12", -1)
                 End If
 
-                Dim d12int As Integer = 0
-                d12int = INI.IniGet(ProfileFile, INISection, "USALS", 0)
+                Dim iUSALS As Integer = 0
+                iUSALS = INI.IniGet(ProfileFile, INISection, "USALS", 0)
                 ' A USALS value of 1 or 2 takes priority. Position mode is chosen only when USALS
                 ' is 0 and Diseqc12 is not -1.
-                If d12int = 1 Then
+                If iUSALS = 1 Then
                     rSTABUSALS.Checked = True
                 Else
-                    If d12int = 2 Then
+                    If iUSALS = 2 Then
                         rSG2100.Checked = True
                     Else
                         If Not d12StrValue = "-1" Then

@@ -129,11 +129,11 @@ Partial Public Class fMain
     End Sub
 
     Private Sub btnSaveProf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveProf.Click
-        Dim CMB As String = LimpiarCadena(cGlobalProfiles.Text)
+        Dim ProfileName As String = LimpiarCadena(cGlobalProfiles.Text)
         Dim isInList As Boolean
-        Dim d_ As Integer
+        Dim i As Integer
 
-        If CMB = "" Then
+        If ProfileName = "" Then
             MsgBox("Please, set name for profile before save it!", vbExclamation)
             cGlobalProfiles.Text = txtSatName.Text
             cGlobalProfiles.Focus()
@@ -159,30 +159,30 @@ Partial Public Class fMain
             End If
         End If
 
-        If SaveGlobalProfile(CMB, False) Then
+        If SaveGlobalProfile(ProfileName, False) Then
 
             isInList = False
 
             ' A name already in the list is not added a second time. Saving it only overwrites the
             ' file.
-            For d_ = 0 To cGlobalProfiles.Items.Count - 1
-                If cGlobalProfiles.Items.Item(d_) = CMB Then
+            For i = 0 To cGlobalProfiles.Items.Count - 1
+                If cGlobalProfiles.Items.Item(i) = ProfileName Then
                     isInList = True
                 End If
             Next
 
             If Not isInList Then
-                cGlobalProfiles.Items.Add(CMB)
-                lblstatus_1.Text = "Profile " & CMB & " saved!"
+                cGlobalProfiles.Items.Add(ProfileName)
+                lblstatus_1.Text = "Profile " & ProfileName & " saved!"
                 ' After a save the combo stops accepting free text, so a new name needs
                 ' btnNewProfile.
                 cGlobalProfiles.DropDownStyle = ComboBoxStyle.DropDownList
             Else
-                lblstatus_1.Text = "Profile " & CMB & " overwritten!"
+                lblstatus_1.Text = "Profile " & ProfileName & " overwritten!"
                 cGlobalProfiles.DropDownStyle = ComboBoxStyle.DropDownList
             End If
 
-            cGlobalProfiles.Text = CMB
+            cGlobalProfiles.Text = ProfileName
 
             btnStart.Enabled = True
         Else

@@ -373,16 +373,16 @@ Partial Public Class fMain
     ''' exists, lstSatReport is cleared even in counting mode.
     ''' </summary>
     Private Function SearchOnLastItem(ByVal tSatID As String, ByVal myFrec As Decimal, ByVal myPol As String, ByVal lUmbral As Double, Optional ByVal GetNumTPs As Boolean = False) As String
-        Dim mLing As String = RutaReports & tSatID & ".txt"
+        Dim ReportFile As String = RutaReports & tSatID & ".txt"
         Dim sFile As String = String.Empty
         'CargarReporte 
         Dim satQRG As String
         Dim satSR As String
         Dim satPol As String
 
-        If File.Exists(mLing) Then
+        If File.Exists(ReportFile) Then
 
-            Dim sr As New System.IO.StreamReader(mLing)
+            Dim sr As New System.IO.StreamReader(ReportFile)
             sFile = sr.ReadToEnd
             sr.Close()
 
@@ -390,22 +390,22 @@ Partial Public Class fMain
             lstSatReport.Items.Clear()
 
             ' Saved blocks are separated by a line of forty dashes.
-            Dim cSFEATU As String() = Split(sFile, "----------------------------------------")
+            Dim ReportBlocks As String() = Split(sFile, "----------------------------------------")
 
             If GetNumTPs Then
-                Return UBound(cSFEATU)
+                Return UBound(ReportBlocks)
             End If
 
             Dim ix As Long
-            For ix = 0 To UBound(cSFEATU)
+            For ix = 0 To UBound(ReportBlocks)
 
                 satQRG = "-"
                 satSR = "-"
                 satPol = "-"
 
-                If cSFEATU(ix) <> String.Empty Then
+                If ReportBlocks(ix) <> String.Empty Then
 
-                    Dim mStr As String() = Split(cSFEATU(ix), vbCrLf)
+                    Dim mStr As String() = Split(ReportBlocks(ix), vbCrLf)
                     Dim i As Integer
                     Dim ipos As Integer = 0
                     Dim busstr As String = String.Empty
@@ -662,7 +662,7 @@ Partial Public Class fMain
 
     Private Sub Button1_Click_3(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        Dim bash As New Process
+        Dim p As New Process
 
         Me.CheckForIllegalCrossThreadCalls = False
 
@@ -676,20 +676,20 @@ Partial Public Class fMain
 
         End If
 
-        bash.StartInfo.WorkingDirectory = "C:\dvbdream\"
-        bash.StartInfo.FileName = "dvbdream.exe"
-        bash.StartInfo.Arguments = ""
+        p.StartInfo.WorkingDirectory = "C:\dvbdream\"
+        p.StartInfo.FileName = "dvbdream.exe"
+        p.StartInfo.Arguments = ""
 
         Select Case cLaunchMode.SelectedIndex
 
             Case 0
-                bash.StartInfo.WindowStyle = ProcessWindowStyle.Maximized
+                p.StartInfo.WindowStyle = ProcessWindowStyle.Maximized
             Case 1
-                bash.StartInfo.WindowStyle = ProcessWindowStyle.Minimized
+                p.StartInfo.WindowStyle = ProcessWindowStyle.Minimized
             Case 2
-                bash.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+                p.StartInfo.WindowStyle = ProcessWindowStyle.Normal
             Case Else
-                bash.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+                p.StartInfo.WindowStyle = ProcessWindowStyle.Normal
 
         End Select
 
@@ -697,16 +697,16 @@ Partial Public Class fMain
 
         ' Redirecting standard input or output requires UseShellExecute to be False, so both
         ' follow the same checkbox.
-        bash.StartInfo.UseShellExecute = Not chkViewDOSWindow.Checked
-        bash.StartInfo.CreateNoWindow = chkViewDOSWindow.Checked
-        bash.StartInfo.RedirectStandardInput = chkViewDOSWindow.Checked
-        bash.StartInfo.RedirectStandardOutput = chkViewDOSWindow.Checked
+        p.StartInfo.UseShellExecute = Not chkViewDOSWindow.Checked
+        p.StartInfo.CreateNoWindow = chkViewDOSWindow.Checked
+        p.StartInfo.RedirectStandardInput = chkViewDOSWindow.Checked
+        p.StartInfo.RedirectStandardOutput = chkViewDOSWindow.Checked
 
-        bash.Start()
+        p.Start()
         ' PriorityClass can only be set on a started process.
-        bash.PriorityClass = ProcessPriorityClass.Normal
+        p.PriorityClass = ProcessPriorityClass.Normal
 
-        Hnlblscan = bash.Handle
+        BLScanHandle = p.Handle
 
     End Sub
 
@@ -739,9 +739,9 @@ Partial Public Class fMain
 
         ' The button toggles between entering a new profile name in an editable box and cancelling
         ' back to the fixed list.
-        Dim sTestProfile As Boolean = cGlobalProfiles.DropDownStyle = ComboBoxStyle.DropDownList
+        Dim bTestProfile As Boolean = cGlobalProfiles.DropDownStyle = ComboBoxStyle.DropDownList
 
-        If sTestProfile Then
+        If bTestProfile Then
             cGlobalProfiles.DropDownStyle = ComboBoxStyle.Simple
             btnStart.Enabled = False
             btnRenameProfile.Enabled = False
@@ -754,8 +754,8 @@ Partial Public Class fMain
             lblstatus_1.Text = "New profile canceled."
             ' Start, Rename and Remove are enabled only for a non-empty selection other than index
             ' 0.
-            sTestProfile = cGlobalProfiles.Text <> String.Empty And Not cGlobalProfiles.SelectedIndex = 0
-            If sTestProfile Then
+            bTestProfile = cGlobalProfiles.Text <> String.Empty And Not cGlobalProfiles.SelectedIndex = 0
+            If bTestProfile Then
                 btnStart.Enabled = True
                 btnRenameProfile.Enabled = True
                 btnRemoveProf.Enabled = True

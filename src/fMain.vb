@@ -85,7 +85,7 @@ Partial Public Class fMain
     ''' Public, so code outside this form can read and overwrite it. It stays Nothing until
     ''' assigned.
     ''' </summary>
-    Public inp As String
+    Public CopyPattern As String
     ''' <summary>
     ''' ArrayList is untyped, so each item read back needs a cast to its real type. The field is
     ''' Nothing until a list is created.
@@ -99,7 +99,7 @@ Partial Public Class fMain
     ''' <summary>
     ''' Starts as IntPtr.Zero until a value is stored.
     ''' </summary>
-    Dim Hnlblscan As IntPtr
+    Dim BLScanHandle As IntPtr
     ''' <summary>
     ''' Public and Nothing until a Stopwatch is created and assigned. Reading it before that throws
     ''' a NullReferenceException.

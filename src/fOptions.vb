@@ -155,7 +155,7 @@ Public Class fOptions
         ' The report is reloaded so the new tolerance and colours take effect.
         fMain.LoadSatReport(fMain.cSatReports.Text)
         INI.IniWrite(RutaConfig, "General", "CopyPattern", txtCopyPattern.Text, False)
-        fMain.inp = txtCopyPattern.Text
+        fMain.CopyPattern = txtCopyPattern.Text
         Me.Close()
     End Sub
 

@@ -1,6 +1,6 @@
 Public Class fStreamReader
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cBDAType.SelectedIndexChanged
+    Private Sub cBDAType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cBDAType.SelectedIndexChanged
 
     End Sub
 

@@ -19,7 +19,7 @@ Module func
     Public DOSOutput As String
     Public BLArguments As String
     Public LastProfile As String
-    Public IniFile As String
+    Public ResultName As String
     Public LNBMode As String
 
     Public RutasArray As New ArrayList

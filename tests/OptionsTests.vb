@@ -108,7 +108,7 @@ Public Class OptionsTests
                      Assert.Equal({"{0}/{2}", "10", CStr(Color.Red.ToArgb)}, {ini.IniGet(Folder & "EBS.ini", "General", "CopyPattern", ""), ini.IniGet(Folder & "EBS.ini", "Report", "Accuracy", ""), ini.IniGet(Folder & "EBS.ini", "Report", "ColorTPNew", "")})
                      Assert.Equal("1", f.lbl_newtps.Text)
                      Assert.Equal(Color.Red.ToArgb, f.lstSatReport.Items(1).ForeColor.ToArgb)
-                     Assert.Equal("{0}/{2}", f.inp)
+                     Assert.Equal("{0}/{2}", f.CopyPattern)
                  End Sub)
     End Sub
 
