@@ -223,7 +223,6 @@ Partial Public Class fMain
                             ' whole-MHz value goes into the item's Tag.
                             lFrecuency = Replace(lFrecuency, ".", Application.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                             Dim lFrecMHz As Long = CType(lFrecuency, Long)
-                            lFrecMHz = Convert.ToInt64(lFrecMHz)
                             ' Separators are removed so the frequency becomes one integer key for
                             ' the searches. With "." as separator, "11778.500" becomes 11778500.
                             Dim lFrecKey As Decimal = CType(Replace(lFrecuency, ".", ""), Decimal)
@@ -519,8 +518,7 @@ Partial Public Class fMain
         Dim sHou As String = Format(iHours, "0#") & ":"
         Dim sMin As String = Format(res.Minutes, "0#") & ":"
         Dim sSeg As String = Format(res.Seconds, "0#")
-        Dim sResult As String = sHou & sMin & sSeg
-        Return sResult
+        Return sHou & sMin & sSeg
 
     End Function
 

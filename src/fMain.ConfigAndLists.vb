@@ -8,9 +8,9 @@ Partial Public Class fMain
         Try
             SendReport("LoadConfig()", True)
             Dim iAux As Integer
-            iAux = CInt(INI.IniGet(RutaConfig, "Window", "Top", CInt(-1)))
+            iAux = CInt(INI.IniGet(RutaConfig, "Window", "Top", -1))
             Dim iAux2 As Integer
-            iAux2 = CInt(INI.IniGet(RutaConfig, "Window", "Left", CInt(-1)))
+            iAux2 = CInt(INI.IniGet(RutaConfig, "Window", "Left", -1))
             ' A stored -1 means no position has been saved. The saved position is applied if
             ' either coordinate is non-negative.
             If iAux >= 0 Or iAux2 >= 0 Then
@@ -19,15 +19,15 @@ Partial Public Class fMain
             End If
             Me.Height = CInt(INI.IniGet(RutaConfig, "Window", "Height", Me.Height))
             Me.Width = CInt(INI.IniGet(RutaConfig, "Window", "Width", Me.Width))
-            Me.WindowState = INI.IniGet(RutaConfig, "Window", "State", CInt(0))
+            Me.WindowState = INI.IniGet(RutaConfig, "Window", "State", 0)
             ' The report box is fitted inside tReport, with a 28-pixel margin in height and 5 in
             ' width.
             Me.txtReports.Height = Me.tReport.Height - 28
             Me.txtReports.Width = Me.tReport.Width - 5
             Me.txtReports.Top = Me.tReport.Top
             Me.txtReports.Left = Me.tReport.Left
-            Me.AlwaysOnTopToolStripMenuItem.CheckState = INI.IniGet(RutaConfig, "General", "AlwaysOnTop", CInt(0))
-            Me.chkViewDOSWindow.CheckState = INI.IniGet(RutaConfig, "General", "ViewDOS", CInt(0))
+            Me.AlwaysOnTopToolStripMenuItem.CheckState = INI.IniGet(RutaConfig, "General", "AlwaysOnTop", 0)
+            Me.chkViewDOSWindow.CheckState = INI.IniGet(RutaConfig, "General", "ViewDOS", 0)
             Dim sLat As String = INI.IniGet(RutaConfig, "General", "Lat", CStr(Me.nLat.Value))
             Dim sLong As String = INI.IniGet(RutaConfig, "General", "Long", CStr(Me.nLong.Value))
             ' The values are stored in tenths. The current culture's separator is put back before
@@ -35,8 +35,8 @@ Partial Public Class fMain
             Me.nLat.Value = CDec(sLat.Insert(sLat.Length - 1, Application.CurrentCulture.NumberFormat.NumberDecimalSeparator))
             Me.nLong.Value = CDec(sLong.Insert(sLong.Length - 1, Application.CurrentCulture.NumberFormat.NumberDecimalSeparator))
             LastProfile = INI.IniGet(RutaConfig, "General", "LastProfile", "")
-            Me.chkSaveGlobalProfBefore.CheckState = INI.IniGet(RutaConfig, "General", "SaveWhenBlindScan", CInt(0))
-            Me.cLaunchMode.Text = Me.cLaunchMode.Items(CInt(INI.IniGet(RutaConfig, "General", "Mode", CInt(2))))
+            Me.chkSaveGlobalProfBefore.CheckState = INI.IniGet(RutaConfig, "General", "SaveWhenBlindScan", 0)
+            Me.cLaunchMode.Text = Me.cLaunchMode.Items(CInt(INI.IniGet(RutaConfig, "General", "Mode", 2)))
 
             Dim sPlayer As String = INI.IniGet(RutaConfig, "Player", "path", "")
             If System.IO.File.Exists(sPlayer) Then
@@ -61,20 +61,20 @@ Partial Public Class fMain
             Me.txtDishInfo.Text = INI.IniGet(RutaConfig, "Report", "DishInfo", "Undefined")
             Me.cCountryRep.Text = INI.IniGet(RutaConfig, "Report", "Country", "Undefined")
             Me.cCityRep.Text = INI.IniGet(RutaConfig, "Report", "City", "Undefined")
-            Me.dUmbral = INI.IniGet(RutaConfig, "Report", "Accuracy", CDec(500))
+            Me.dUmbral = INI.IniGet(RutaConfig, "Report", "Accuracy", 500)
             ' Colors are stored as ARGB integers.
             TPNewClr = Color.FromArgb(INI.IniGet(RutaConfig, "Report", "ColorTPNew", Color.Black.ToArgb))
             TPOldClr = Color.FromArgb(INI.IniGet(RutaConfig, "Report", "ColorTPOld", Color.Gray.ToArgb))
             TPBackColor = Color.FromArgb(INI.IniGet(RutaConfig, "Report", "ColorTPBackColor", Color.White.ToArgb))
 
-            Me.chkCompareReports.CheckState = INI.IniGet(RutaConfig, "General", "CompareReports", CInt(0))
-            Me.chkSatFeedsCheck.CheckState = INI.IniGet(RutaConfig, "General", "CheckSatFeeds", CInt(1))
+            Me.chkCompareReports.CheckState = INI.IniGet(RutaConfig, "General", "CompareReports", 0)
+            Me.chkSatFeedsCheck.CheckState = INI.IniGet(RutaConfig, "General", "CheckSatFeeds", 1)
 
             Me.pGenealReport.Hide()
             Me.pComments.Hide()
 
             'Donation
-            If CDbl(INI.IniGet(RutaConfig, "General", "Donation", CInt(0))) = 0 Then
+            If CDbl(INI.IniGet(RutaConfig, "General", "Donation", 0)) = 0 Then
                 ' The prompt is shown only while the stored Donation value is 0.
                 Dim iAnswer As DialogResult = CType(MsgBox("Hello, " & vbCrLf & vbCrLf & _
                                                                   "I try to keep this program as free. " & _
@@ -124,7 +124,7 @@ Partial Public Class fMain
             INI.IniWrite(RutaConfig, "General", "CheckSatFeeds", CStr(chkSatFeedsCheck.CheckState))
             ' The flag is set on every save, so the prompt in LoadConfig appears only until the
             ' first save.
-            INI.IniWrite(RutaConfig, "General", "Donation", CStr(1))
+            INI.IniWrite(RutaConfig, "General", "Donation", "1")
 
             INI.IniWrite(RutaConfig, "Report", "NickName", Me.txtNick.Text)
             INI.IniWrite(RutaConfig, "Report", "DishInfo", Me.txtDishInfo.Text)

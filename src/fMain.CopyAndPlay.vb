@@ -69,7 +69,7 @@ Partial Public Class fMain
             If chkSatFeedsCheck.Checked = True Then
                 ' This search runs before the folder checks, so it still happens when neither
                 ' report folder exists.
-                SearchSatFeedsItem(txtSatPos.Text, 0, "V", CType(dUmbral, Double), True)
+                SearchSatFeedsItem(txtSatPos.Text, 0, "V", dUmbral, True)
             End If
             'Loop Backups
             If Directory.Exists(txtReportTxt.Text) Then
@@ -203,8 +203,8 @@ Partial Public Class fMain
     Private Sub PlayInter(ByVal PlayerID As String)
         Dim RutaPlayer As String = INI.IniGet(RutaConfig, PlayerID, "path", "")
         Dim Player_ARG As String = INI.IniGet(RutaConfig, PlayerID, "arg", "")
-        Dim InKHz As Integer = CInt(INI.IniGet(RutaConfig, PlayerID, "kHz", CStr(0)))
-        Dim CloseApp As Integer = CInt(INI.IniGet(RutaConfig, PlayerID, "closeapp", CStr(1)))
+        Dim InKHz As Integer = CInt(INI.IniGet(RutaConfig, PlayerID, "kHz", "0"))
+        Dim CloseApp As Integer = CInt(INI.IniGet(RutaConfig, PlayerID, "closeapp", "1"))
 
         If lstSatReport.SelectedItems.Count >= 1 Then 'Use Selected vars
             If File.Exists(RutaPlayer) Then
@@ -223,7 +223,6 @@ Partial Public Class fMain
                     ' Converting the text to Long rounds half to even, so 11727.5 gives 11728 and
                     ' 11726.5 gives 11726. A kHz value other than 0 or 1 leaves FrecStr empty.
                     frec = CType(FR, Long)
-                    frec = System.Math.Round(CDec(frec))
                     FrecStr = CStr(frec)
                 End If
 

@@ -147,8 +147,6 @@ Partial Public Class fMain
                 If tmpSection.StartsWith("scan", StringComparison.OrdinalIgnoreCase) Then INI.IniDeleteSection(ProfileFile, tmpSection)
             Next
 
-
-            Dim ScanDisable As String = ""
             Dim pos As Integer = 0
 
 
@@ -225,8 +223,6 @@ Partial Public Class fMain
 
 
             Dim INISection As String = "Options"
-
-            Dim i As Integer
 
             ' Loading a range file replaces only the scan list. All other controls keep their
             ' current values.

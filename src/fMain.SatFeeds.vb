@@ -14,7 +14,6 @@ Partial Public Class fMain
 
         Dim URL As String = "http://satfeeds.info/save.php"
         Dim useragent As String = My.Application.Info.Trademark & Space(1) & My.Application.Info.Version.ToString
-        Dim mPreGet As String = String.Empty
 
 
         If lstSatReport.SelectedItems.Count >= 1 Then
@@ -409,7 +408,6 @@ Partial Public Class fMain
                     Dim i As Integer
                     Dim ipos As Integer = 0
                     Dim busstr As String = String.Empty
-                    Dim val(UBound(mStr)) As String
                     Dim OutStr As String = String.Empty
 
                     ' The last line of each block is not examined.

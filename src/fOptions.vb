@@ -4,23 +4,18 @@ Public Class fOptions
         Dim ruta = RutaSoftware & "StreamReader.ini"
         ' Stored values are positions in the fixed designer item lists, so reordering items
         ' changes the meaning of saved files. An index outside the list throws on assignment.
-        Dim BDAType As Integer = INI.IniGet(ruta, "StreamReader", "BDAType", 0)
-        cBDAType.SelectedIndex = BDAType
-        Dim Modulation As Integer = INI.IniGet(ruta, "StreamReader", "Modulation", 0)
-        cMod.SelectedIndex = Modulation
-        Dim Inversion As Integer = INI.IniGet(ruta, "StreamReader", "Inversion", 0)
-        cSpectral.SelectedIndex = Inversion
-        Dim Pilot As Integer = INI.IniGet(ruta, "StreamReader", "Pilot", 0)
-        cS2Pilot.SelectedIndex = Pilot
-        Dim RollOff As Integer = INI.IniGet(ruta, "StreamReader", "RollOff", 0)
-        cS2rolloff.SelectedIndex = RollOff
+        cBDAType.SelectedIndex = INI.IniGet(ruta, "StreamReader", "BDAType", 0)
+        cMod.SelectedIndex = INI.IniGet(ruta, "StreamReader", "Modulation", 0)
+        cSpectral.SelectedIndex = INI.IniGet(ruta, "StreamReader", "Inversion", 0)
+        cS2Pilot.SelectedIndex = INI.IniGet(ruta, "StreamReader", "Pilot", 0)
+        cS2rolloff.SelectedIndex = INI.IniGet(ruta, "StreamReader", "RollOff", 0)
         ' The integer becomes a CheckState: 0 unchecked, 1 checked, 2 indeterminate. HWControl,
         ' VoltBoost and LNBPower default to checked.
-        chkDirectHW.CheckState = CType(INI.IniGet(ruta, "StreamReader", "HWControl", 1), Integer)
-        chkVoltageBoost.CheckState = CType(INI.IniGet(ruta, "StreamReader", "VoltBoost", 1), Integer)
-        chkTrickApsk.CheckState = CType(INI.IniGet(ruta, "StreamReader", "TrickAPSK", 0), Integer)
-        chkLnbPower.CheckState = CType(INI.IniGet(ruta, "StreamReader", "LNBPower", 1), Integer)
-        chkLNBPoweroff.CheckState = CType(INI.IniGet(ruta, "StreamReader", "LNBPwrOff", 0), Integer)
+        chkDirectHW.CheckState = INI.IniGet(ruta, "StreamReader", "HWControl", 1)
+        chkVoltageBoost.CheckState = INI.IniGet(ruta, "StreamReader", "VoltBoost", 1)
+        chkTrickApsk.CheckState = INI.IniGet(ruta, "StreamReader", "TrickAPSK", 0)
+        chkLnbPower.CheckState = INI.IniGet(ruta, "StreamReader", "LNBPower", 1)
+        chkLNBPoweroff.CheckState = INI.IniGet(ruta, "StreamReader", "LNBPwrOff", 0)
         fMain.SendReport("Device configuration readed from the StreamReader.ini", False)
     End Sub
     Private Sub SaveDeviceConfig()
@@ -45,8 +40,7 @@ Public Class fOptions
         Me.TopMost = fMain.TopMost
         OpenDeviceConfig()
         ' With no stored pattern, the sample text of the label is the default.
-        Dim CopyPatternIni As String = INI.IniGet(RutaConfig, "General", "CopyPattern", lblCopyPatternSample.Text)
-        txtCopyPattern.Text = CopyPatternIni
+        txtCopyPattern.Text = INI.IniGet(RutaConfig, "General", "CopyPattern", lblCopyPatternSample.Text)
         Dim CopyPatternOut As String = fMain.CopyPatternR(txtCopyPattern.Text)
         ' The string "ERR" from CopyPatternR means there is nothing to preview, so a hint is shown
         ' instead.
@@ -69,12 +63,12 @@ Public Class fOptions
     Private Sub LoadPlayer(ByVal PlayerID As String)
         txtVLCPath.Text = INI.IniGet(RutaConfig, PlayerID, "path", "")
         txtArg.Text = INI.IniGet(RutaConfig, PlayerID, "arg", "")
-        chkkHz.CheckState = CType(INI.IniGet(RutaConfig, PlayerID, "kHz", 0), Integer)
+        chkkHz.CheckState = INI.IniGet(RutaConfig, PlayerID, "kHz", 0)
         ' This must come after txtArg is loaded. Setting a checked state raises CheckStateChanged,
         ' which empties and disables txtArg, so a stored TSReaderHack of 1 always shows empty
         ' arguments.
-        TSReaderRegeditModToolStripMenuItem.CheckState = CType(INI.IniGet(RutaConfig, PlayerID, "TSReaderHack", 0), Integer)
-        chkCloseInstance.CheckState = CType(INI.IniGet(RutaConfig, PlayerID, "closeapp", 1), Integer)
+        TSReaderRegeditModToolStripMenuItem.CheckState = INI.IniGet(RutaConfig, PlayerID, "TSReaderHack", 0)
+        chkCloseInstance.CheckState = INI.IniGet(RutaConfig, PlayerID, "closeapp", 1)
         fMain.SendReport("LoadPlayer -> ID: " & PlayerID, True)
     End Sub
     Private Sub SavePlayer(ByVal PlayerID As String)

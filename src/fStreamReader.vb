@@ -21,20 +21,14 @@ Public Class fStreamReader
     Private Sub OpenDeviceConfig()
         ' The file name is appended directly, so RutaSoftware must end with a path separator.
         Dim iniFile As String = RutaSoftware & "StreamReader.ini"
-        Dim BDAType, Modulation, Inversion, pilot, RollOff As Integer
         ' Each stored number is the item index of its list, so the order of the Items in each
         ' combo box is the file format. Reordering or inserting items changes what existing files
         ' mean, and a stored index past the last item makes SelectedIndex throw.
-        BDAType = INI.IniGet(iniFile, "StreamReader", "BDAType", 0)
-        cBDAType.SelectedIndex = BDAType
-        Modulation = INI.IniGet(iniFile, "StreamReader", "Modulation", 0)
-        cMod.SelectedIndex = Modulation
-        Inversion = INI.IniGet(iniFile, "StreamReader", "Inversion", 0)
-        cSpectral.SelectedIndex = Inversion
-        pilot = INI.IniGet(iniFile, "StreamReader", "Pilot", 0)
-        cS2Pilot.SelectedIndex = pilot
-        RollOff = INI.IniGet(iniFile, "StreamReader", "RollOff", 0)
-        cS2rolloff.SelectedIndex = RollOff
+        cBDAType.SelectedIndex = INI.IniGet(iniFile, "StreamReader", "BDAType", 0)
+        cMod.SelectedIndex = INI.IniGet(iniFile, "StreamReader", "Modulation", 0)
+        cSpectral.SelectedIndex = INI.IniGet(iniFile, "StreamReader", "Inversion", 0)
+        cS2Pilot.SelectedIndex = INI.IniGet(iniFile, "StreamReader", "Pilot", 0)
+        cS2rolloff.SelectedIndex = INI.IniGet(iniFile, "StreamReader", "RollOff", 0)
         ' The check boxes store CheckState as a number: 0 is unchecked and 1 is checked. The
         ' defaults of 1 start Direct HW Control, Voltage Boost and LNB Power checked.
         chkDirectHW.CheckState = INI.IniGet(iniFile, "StreamReader", "HWControl", 1)
