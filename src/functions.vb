@@ -511,22 +511,21 @@ L0:
 #End Region
 
     ''' <summary>
-    ''' The numeric cases are the PlatformID values: 0 Win32S, 1 Win32Windows, 2 Win32NT, 3 WinCE. A
-    ''' minor version not listed under major 5 or 6 leaves "Unknown".
+    ''' A minor version not listed under major 5 or 6 leaves "Unknown".
     ''' </summary>
     Function GetOSVersion() As String
         Dim OSver As String = "Unknown"
         Select Case Environment.OSVersion.Platform
-            Case 0 'Win32S
+            Case PlatformID.Win32S
                 OSver = "Win 3.1"
-            Case 1 'Win 9X, Win ME
+            Case PlatformID.Win32Windows 'Win 9X, Win ME
                 Select Case Environment.OSVersion.Version.Minor
                     Case 0 : OSver = "Windows 95"
                     Case 10 : OSver = "Windows 98"
                     Case 90 : OSver = "Winndows ME"
                     Case Else : OSver = "Unknown"
                 End Select
-            Case 2 'Win NT, 2000, XP, 2003, Vista, Win7
+            Case PlatformID.Win32NT 'Win NT, 2000, XP, 2003, Vista, Win7
                 Select Case Environment.OSVersion.Version.Major
                     Case 3 'a winnt 3.51
                         OSver = "Windows NT 3.51"
@@ -547,7 +546,7 @@ L0:
                     Case Else
                         OSver = "Unknown"
                 End Select
-            Case 3 'Win CE
+            Case PlatformID.WinCE
                 OSver = "Win CE"
         End Select
         Return OSver
@@ -759,13 +758,13 @@ Module StreamReaderCrazy
     Public Function GetDVBType(ByVal TypeID As Single) As String
         Dim Res As String = "UNKNOWN DEV."
         Select Case TypeID
-            Case 0
+            Case DeviceType.DEV_SATELLITE
                 Return "DVB-S"
-            Case 1
+            Case DeviceType.DEV_TERRESTRIAL
                 Return "DVB-T"
-            Case 2
+            Case DeviceType.DEV_CABLE
                 Return "DVB-C"
-            Case 3
+            Case DeviceType.DEV_ATSC
                 Return "ATSC"
             Case Else
                 Return Res
