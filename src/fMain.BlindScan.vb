@@ -77,7 +77,6 @@ Partial Public Class fMain
                         Dim pos As Integer = 0
                         Dim Sentence As String
                         Dim PalabraABuscar As String = String.Empty
-                        Dim cadena(UBound(linesData)) As String
                         ' The last line of each block is never searched. For a block that ends in
                         ' CrLf, that line is the empty remainder after the final CrLf.
                         For i As Integer = 0 To UBound(linesData) - 1
