@@ -245,7 +245,8 @@ Partial Public Class fMain
 
                 .EnabledDisabledControls(True)
                 LastProfile = cGlobalProfiles.Text
-                Call OpenGlobalProfile(cGlobalProfiles.Text, False)
+                ' Mono raises this with no selection when the chosen entry is removed; no profile is opened then.
+                If cGlobalProfiles.SelectedIndex <> -1 Then Call OpenGlobalProfile(cGlobalProfiles.Text, False)
 
                 If cGlobalProfiles.Text = "" Then
                     .btnStart.Enabled = False
@@ -253,6 +254,7 @@ Partial Public Class fMain
                     .btnStart.Enabled = True
                     .btnRemoveProf.Enabled = True
                     .btnRenameProfile.Enabled = True
+                    .btnSaveProf.Enabled = True
                     .btnNewProfile.Enabled = True
                 End If
 

@@ -58,12 +58,14 @@ Public Class ProfileTests
         WithMain(Sub(f)
                      ScanTests.NewProfile(f, "Astra", "Astra 1", "Horizontal")
                      ScanTests.NewProfile(f, "HotBird", "Hot Bird", "Vertical")
+                     f.cGlobalProfiles.SelectedIndex = 0
                      f.cGlobalProfiles.Text = "Astra"
                      Assert.Equal("0192", f.txtSatPos.Text)
                      Assert.Equal("Astra 1", f.txtSatName.Text)
                      f.nLat.Value = 40D
                      f.nLong.Value = -6D
                      f.btnSaveProf.PerformClick()
+                     Assert.Equal("Profile Astra overwritten!", f.lblstatus_1.Text)
                      f.cGlobalProfiles.Text = "HotBird"
                      f.cGlobalProfiles.Text = "Astra"
                      Assert.Equal({40D, -6D}, {f.nLat.Value, f.nLong.Value})
@@ -88,6 +90,7 @@ Public Class ProfileTests
                      Assert.Equal("Delete profile: HotBird" & vbCrLf & vbCrLf & "Are you sure?", asked)
                      Assert.False(File.Exists(Folder & "profiles/HotBird.ini"))
                      Assert.DoesNotContain("HotBird", f.cGlobalProfiles.Items.Cast(Of String))
+                     Assert.Equal({Folder & "profiles/Astra_19E.ini"}, Directory.GetFiles(Folder & "profiles"))
                  End Sub)
     End Sub
 
